@@ -1,0 +1,25 @@
+Partial Public NotInheritable Class SplashScreen1
+
+    ''' <summary>
+    ''' Version.Text is overwritten by its own format result, so this handler should run once per
+    ''' form instance.
+    ''' </summary>
+    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        'Set up the dialog text at runtime according to the application's assembly information.  
+
+        'Application title
+        If My.Application.Info.Title <> "" Then
+            ApplicationTitle.Text = My.Application.Info.Title
+        Else
+            'If the application title is missing, use the application name, without the extension
+            ApplicationTitle.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+        End If
+
+        'Format the version information using the text set into the Version control at design time as the
+        '  formatting string.  This allows for effective localization if desired.
+        Version.Text = System.String.Format(Version.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build)
+        Label_Version.Text = "[ " & My.Application.Info.Version.Major & " : " & My.Application.Info.Version.Minor & " : " & My.Application.Info.Version.Build & " ]"
+        Copyright.Text = My.Application.Info.Copyright
+    End Sub
+
+End Class
