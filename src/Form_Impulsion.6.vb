@@ -374,6 +374,8 @@ Partial Public Class Form_Impulsion
     ''' active ways for every diffuser.
     ''' </summary>
     Private Sub IV_TrackBar_ValueChanged(sender As Object, e As EventArgs) Handles IV_TrackBar.ValueChanged
+        ' Mono raises ValueChanged while InitializeComponent sets the range, before any template.
+        If Plantilla_Impulsion Is Nothing Then Exit Sub
         ' With a template offering only two configurations, position 2 is skipped: moving off 1
         ' lands on 3, and from anywhere else it lands on 1. Setting Value here raises this handler
         ' again, but the new value is 1 or 3, so it does not recurse further.

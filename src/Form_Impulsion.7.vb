@@ -259,7 +259,7 @@ Partial Public Class Form_Impulsion
         mciSendString("close myWAV", vbNullString, 0, 0)
 
         'PANEL DE VISUALIZACION DEL ESQUEMA
-        Imagen_PictureBox.Image = Image.FromFile(ListaRutas(0))
+        Imagen_PictureBox.Image = Image.FromFile(ListaRutas(0).Replace("\", IO.Path.DirectorySeparatorChar))
         Ampliar_Foto_button.Visible = True
 
         Actualizar_Fichas_Tecnicas()
@@ -290,7 +290,7 @@ Partial Public Class Form_Impulsion
         Else
             Ampliar_Foto_button.Visible = True
             mciSendString("close myWAV", vbNullString, 0, 0)
-            Imagen_PictureBox.Image = Image.FromFile(ListaRutas(SeleccionID))
+            Imagen_PictureBox.Image = Image.FromFile(ListaRutas(SeleccionID).Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
     End Sub

@@ -7,8 +7,6 @@ Imports System.Data.OleDb
 Partial Public Class Form_Impulsion
     Inherits System.Windows.Forms.Form
 
-    ' Decalaramos la funcion API para enviar cadenas de texto de multimedia programacion con el multimedia expecifico
-    Public Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     'Control Video
     Dim VideoEnPausa As Boolean = False

@@ -1,7 +1,6 @@
 Partial Public Class Form_Retorno
     Inherits System.Windows.Forms.Form
 
-    Public Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     ''' <summary>
     ''' The alias is closed first so that opening a new file under the same alias works when a video

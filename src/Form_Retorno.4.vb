@@ -4,11 +4,6 @@ Imports System.Windows.Forms
 Partial Public Class Form_Retorno
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' ANSI entry point of the winmm MCI command interface. Every call here passes a zero-length
-    ''' return buffer, so no reply text is read.
-    ''' </summary>
-    Public Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     Public Sub Pintar_Imagen()
 
@@ -137,7 +132,7 @@ Partial Public Class Form_Retorno
 
             'MOSTRAR EL PRINCIPIO:
             '---------------------------------------------------------
-            Imagen_PictureBox.Image = Global.System.Drawing.Image.FromFile(ListaRutas(0))
+            Imagen_PictureBox.Image = Global.System.Drawing.Image.FromFile(ListaRutas(0).Replace("\", IO.Path.DirectorySeparatorChar))
 
             Actualizar_Fichas_Tecnicas()
             Actualizar_BIM()
@@ -169,7 +164,7 @@ Partial Public Class Form_Retorno
             Dim CommandS As String = "close myWAV"
             Dim ReturnS As String = Nothing
             mciSendString(CommandS, ReturnS, 0, 0)
-            Imagen_PictureBox.Image = Global.System.Drawing.Image.FromFile(ListaRutas(Indice))
+            Imagen_PictureBox.Image = Global.System.Drawing.Image.FromFile(ListaRutas(Indice).Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
     End Sub

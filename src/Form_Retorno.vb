@@ -3,8 +3,6 @@ Partial Class Form_Retorno
     Inherits System.Windows.Forms.Form
 
 #Region "Declaraciones"
-    'Declaracion de funcion para reproducir video ----------------------------------------------
-    Public Declare Ansi Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByRef lpstrCommand As String, ByRef lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
 
     ''' <summary>
     ''' This starts as True, so it already has that value before any control event fires during form

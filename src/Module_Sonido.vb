@@ -88,18 +88,61 @@ Module Module_Sonido
         End With
     End Sub
 
-    Private Sub Transformar_En_Punto_Critico(ByVal P As PointF)
+    ''' <summary>
+    ''' Sets the occupied-zone bounds Xmin..Ymax and the points where the sound pressure is taken:
+    ''' under the central diffuser of the middle row, brought into the occupied zone, at the outlet
+    ''' height brought into the zone. With an even number of columns there are two central
+    ''' diffusers, P1 on the left and P2 on the right; otherwise P2 is (0,0), which counts as absent.
+    ''' DifusorColFil reads Local_En_Curso, so local must be Local_En_Curso.
+    ''' </summary>
+    Sub Determinar_Puntos_Criticos(ByVal local As Estructura_Local)
+        With local
+            ' Same bounds as the jet engine: walls 1 and 3 limit X, walls 4 and 2 limit Y, and a
+            ' window wall uses the window distance.
+            Dim D(4) As Single
+            For w = 1 To 4
+                If .Pared(w) Then
+                    D(w) = .Distancia_Ventana_Zona_Ocupada
+                Else
+                    D(w) = .Distancia_Pared_Zona_Ocupada
+                End If
+            Next
+            Xmin = D(1)
+            Xmax = .Profundidad_Local - D(3)
+            Ymin = D(4)
+            Ymax = .Anchura_Local - D(2)
+
+            ' For even counts the integer division gives the left one of the two central columns.
+            Dim N_Columnas As Integer = .Parametros_Impulsion_Local.N_ColumnaX
+            Dim Columna_Central As Integer = (N_Columnas + 1) \ 2
+            Dim Fila_Central As Integer = (.Parametros_Impulsion_Local.N_LineaY + 1) \ 2
+
+            Dim Difusor As Estructure_Difusor = DifusorColFil(Columna_Central, Fila_Central)
+            H_Critica = Math.Min(Math.Max(Difusor.Z_D, .Altura_Minima_Zona_Ocupada), .Altura_Maxima_Zona_Ocupada)
+            P1 = New PointF(Difusor.X_D, Difusor.Y_D)
+            Transformar_En_Punto_Critico(P1)
+
+            P2 = New PointF(0, 0)
+            If EsPar(N_Columnas) Then
+                Difusor = DifusorColFil(Columna_Central + 1, Fila_Central)
+                P2 = New PointF(Difusor.X_D, Difusor.Y_D)
+                Transformar_En_Punto_Critico(P2)
+            End If
+        End With
+    End Sub
+
+    Private Sub Transformar_En_Punto_Critico(ByRef P As PointF)
         Select Case P.X
             Case Is < Xmin
                 P.X = Xmin
-            Case Is > Xmin
+            Case Is > Xmax
                 P.X = Xmax
         End Select
 
         Select Case P.Y
             Case Is < Ymin
                 P.Y = Ymin
-            Case Is > Ymin
+            Case Is > Ymax
                 P.Y = Ymax
         End Select
     End Sub

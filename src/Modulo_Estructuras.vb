@@ -1347,7 +1347,7 @@ Module Modulo_Estructuras
                     Seleccionado = .Seleccionado
                     Flujo_TurbulentoActivado = .Flujo_TurbulentoActivado
                     Factor_Vias = .Factor_Vias
-                    K_Dif = -K_Dif
+                    K_Dif = .K_Dif
                 End With
             End If
         End Sub
@@ -1938,7 +1938,7 @@ Module Modulo_Estructuras
         Public Distancia_Pared_Zona_Ocupada As Single
         Public Distancia_Ventana_Zona_Ocupada As Single
 
-        Public Pared(2) As Boolean
+        Public Pared(4) As Boolean
 
         Public Condicion_VMax As Boolean
         Public Condicion_Presion_Sonora As Boolean
@@ -1999,6 +1999,190 @@ Module Modulo_Estructuras
         Public Ruta_VenaY_Report_Extended As String
         Public BitMap_VenaZ_Report_Extended As Bitmap
         Public Ruta_VenaZ_Report_Extended As String
+
+        ''' <summary>
+        ''' Every construction, copies included, takes the next value of Proyecto.Indice_Locales_Creados,
+        ''' as Estructura_Zona does, so the first room of a project gets Id 0 and ids are never reused.
+        ''' A copy is deep: the parameters, results, diffusers, wall flags and bitmaps are new objects,
+        ''' and only the supply and return templates (catalogue data) are shared. The temporary image
+        ''' paths are built from Id_Local, so every room writes its own files.
+        ''' </summary>
+        Public Sub New(Optional ByVal Local_A_Copiar As Estructura_Local = Nothing)
+            Id_Local = Proyecto.Indice_Locales_Creados
+            Proyecto.Indice_Locales_Creados += 1
+            Indice_Local = Id_Local
+
+            If Local_A_Copiar Is Nothing Then
+                ' The first room of a new project, with ValorIdioma 0, is named "Local_0".
+                Nombre_Local = Local_Texto(ValorIdioma) & "_" & Id_Local
+                Vista_En_Curso = 0
+
+                ' Iso1 accepts 0.1 to 1 for velocity; the temperature takes the sign of Delta_T.
+                IsoVelocidad = 0.25
+                IsoTemperatura = -1
+                IsoInduccion = 2
+                IsoSeleccionado = 0
+                VisualizarFilas = True
+                NumeroFilaColumna = 1
+                Difusor_Vista = New Point(1, 1)
+
+                ' Medium absorption, alfa 0.2.
+                Indice_Absorpcion_Acustica = 2
+                Alfa_Acustica = 0.2
+                Profundidad_Local = 5
+                Anchura_Local = 4
+                Altura_Local = 3
+                Altura_Maxima_Zona_Ocupada = 1.8
+                Altura_Minima_Zona_Ocupada = 0.1
+                Distancia_Pared_Zona_Ocupada = 0.5
+                Distancia_Ventana_Zona_Ocupada = 1
+
+                Condicion_VMax = True
+                Condicion_Presion_Sonora = True
+                Presion_Sonora_Max = 35
+                Potencia_Sonora_Max = 40
+                V_Res = 0.2
+                V_Max = 0.25
+                A_Acustica = 0
+                Q_Total = 1000
+                Delta_T = -8
+                Renovaciones_Hora = 0
+                PotenciaKW = 0
+                PotenciaWM2 = 0
+
+                Impulsion_Activa = False
+                Id_Difusor_Impulsion = 0
+                Plantilla_Impulsion_Local = Nothing
+                Parametros_Impulsion_Local = New Estructura_Parametros_Impulsion(Nothing)
+                Resultados_Impulsion_Local = New Estructura_Resultados_Impulsion(Nothing)
+                ' Form_Impulsion adds the first diffuser when supply is activated.
+                Difusores = New List(Of Estructure_Difusor)
+                EspecificacionImpulsion = ""
+                ReferenciaCompletaImpulsion = ""
+
+                Retorno_Activo = False
+                ' With the default return flow, the return airflow follows the total supply flow.
+                CaudalRetorno_Defecto = True
+                Id_Difusor_Retorno = 0
+                Q_Total_Retorno = Q_Total
+                Plantilla_Retorno_Local = Nothing
+                Parametros_Retorno_Local = New Estructura_Parametros_Retorno(Nothing)
+                Resultados_Retorno_Local = New Estructura_Resultados_Retorno(Nothing)
+                EspecificacionRetorno = ""
+                ReferenciaCompletaRetorno = ""
+
+                ' The screen bitmaps take the size of their boxes (Geometria_Planta_XY_PictureBox,
+                ' Pb_Vena_Y and PB_Vena_Z); the report bitmaps are drawn larger.
+                BitMap_Geometria = New Bitmap(217, 178)
+                BitMap_Geometria_Report = New Bitmap(800, 600)
+                BitMap_VenaY = New Bitmap(312, 292)
+                BitMap_VenaZ = New Bitmap(312, 296)
+                BitMap_Espectro_Report_Extended = New Bitmap(800, 600)
+                BitMap_VenaY_Report = New Bitmap(800, 600)
+                BitMap_VenaZ_Report = New Bitmap(800, 600)
+                BitMap_VenaY_Report_Extended = New Bitmap(800, 600)
+                BitMap_VenaZ_Report_Extended = New Bitmap(800, 600)
+            Else
+                With Local_A_Copiar
+                    ' The name is bumped until no room in Proyecto.Lista_Zonas uses it, as a zone copy
+                    ' does with its own name.
+                    Dim Nombre_Buscado As String = Asignar_Nombre(.Nombre_Local)
+                    Dim Nombre_Repetido As Boolean = True
+                    While Nombre_Repetido
+                        Nombre_Repetido = False
+                        For Each Zona_Existente In Proyecto.Lista_Zonas
+                            For Each Local_Existente In Zona_Existente.Listado_Locales
+                                If Local_Existente.Nombre_Local = Nombre_Buscado Then Nombre_Repetido = True
+                            Next
+                        Next
+                        If Nombre_Repetido Then Nombre_Buscado = Asignar_Nombre(Nombre_Buscado)
+                    End While
+                    Nombre_Local = Nombre_Buscado
+                    Vista_En_Curso = .Vista_En_Curso
+
+                    IsoVelocidad = .IsoVelocidad
+                    IsoTemperatura = .IsoTemperatura
+                    IsoInduccion = .IsoInduccion
+                    IsoSeleccionado = .IsoSeleccionado
+                    VisualizarFilas = .VisualizarFilas
+                    NumeroFilaColumna = .NumeroFilaColumna
+                    Difusor_Vista = .Difusor_Vista
+
+                    Indice_Absorpcion_Acustica = .Indice_Absorpcion_Acustica
+                    Alfa_Acustica = .Alfa_Acustica
+                    Profundidad_Local = .Profundidad_Local
+                    Anchura_Local = .Anchura_Local
+                    Altura_Local = .Altura_Local
+                    Altura_Maxima_Zona_Ocupada = .Altura_Maxima_Zona_Ocupada
+                    Altura_Minima_Zona_Ocupada = .Altura_Minima_Zona_Ocupada
+                    Distancia_Pared_Zona_Ocupada = .Distancia_Pared_Zona_Ocupada
+                    Distancia_Ventana_Zona_Ocupada = .Distancia_Ventana_Zona_Ocupada
+                    ' Walls are numbered 1 to 4; slot 0 is not used.
+                    For i = 1 To 4
+                        Pared(i) = .Pared(i)
+                    Next
+
+                    Condicion_VMax = .Condicion_VMax
+                    Condicion_Presion_Sonora = .Condicion_Presion_Sonora
+                    Presion_Sonora_Max = .Presion_Sonora_Max
+                    Potencia_Sonora_Max = .Potencia_Sonora_Max
+                    V_Res = .V_Res
+                    V_Max = .V_Max
+                    A_Acustica = .A_Acustica
+                    Q_Total = .Q_Total
+                    Delta_T = .Delta_T
+                    Renovaciones_Hora = .Renovaciones_Hora
+                    PotenciaKW = .PotenciaKW
+                    PotenciaWM2 = .PotenciaWM2
+
+                    Impulsion_Activa = .Impulsion_Activa
+                    Id_Difusor_Impulsion = .Id_Difusor_Impulsion
+                    Plantilla_Impulsion_Local = .Plantilla_Impulsion_Local
+                    Parametros_Impulsion_Local = New Estructura_Parametros_Impulsion(.Parametros_Impulsion_Local)
+                    Resultados_Impulsion_Local = New Estructura_Resultados_Impulsion(.Resultados_Impulsion_Local)
+                    Difusores = New List(Of Estructure_Difusor)
+                    For Each Difusor In .Difusores
+                        Difusores.Add(New Estructure_Difusor(Difusor))
+                    Next
+                    EspecificacionImpulsion = .EspecificacionImpulsion
+                    ReferenciaCompletaImpulsion = .ReferenciaCompletaImpulsion
+
+                    Retorno_Activo = .Retorno_Activo
+                    CaudalRetorno_Defecto = .CaudalRetorno_Defecto
+                    Id_Difusor_Retorno = .Id_Difusor_Retorno
+                    Q_Total_Retorno = .Q_Total_Retorno
+                    Plantilla_Retorno_Local = .Plantilla_Retorno_Local
+                    Parametros_Retorno_Local = New Estructura_Parametros_Retorno(.Parametros_Retorno_Local)
+                    Resultados_Retorno_Local = New Estructura_Resultados_Retorno(.Resultados_Retorno_Local)
+                    EspecificacionRetorno = .EspecificacionRetorno
+                    ReferenciaCompletaRetorno = .ReferenciaCompletaRetorno
+
+                    ' Each bitmap is cloned, because the drawing routines draw into them in place.
+                    BitMap_Geometria = New Bitmap(.BitMap_Geometria)
+                    BitMap_Geometria_Report = New Bitmap(.BitMap_Geometria_Report)
+                    BitMap_VenaY = New Bitmap(.BitMap_VenaY)
+                    BitMap_VenaZ = New Bitmap(.BitMap_VenaZ)
+                    BitMap_Espectro_Report_Extended = New Bitmap(.BitMap_Espectro_Report_Extended)
+                    BitMap_VenaY_Report = New Bitmap(.BitMap_VenaY_Report)
+                    BitMap_VenaZ_Report = New Bitmap(.BitMap_VenaZ_Report)
+                    BitMap_VenaY_Report_Extended = New Bitmap(.BitMap_VenaY_Report_Extended)
+                    BitMap_VenaZ_Report_Extended = New Bitmap(.BitMap_VenaZ_Report_Extended)
+                End With
+            End If
+
+            ' The files go to the temporary folder that Principal creates and Limpiar_Carpeta_Temporal
+            ' empties. A copy never reuses the paths of its source.
+            Dim Carpeta As String = Application.StartupPath & "\Fotos\general\temporal\"
+            Ruta_Geometria = Carpeta & "Geometria_" & Id_Local & ".bmp"
+            Ruta_Geometria_Report = Carpeta & "Geometria_Report_" & Id_Local & ".bmp"
+            Ruta_VenaY = Carpeta & "VenaY_" & Id_Local & ".bmp"
+            Ruta_VenaZ = Carpeta & "VenaZ_" & Id_Local & ".bmp"
+            Ruta_Espectro_Report_Extended = Carpeta & "Espectro_Report_Extended_" & Id_Local & ".bmp"
+            Ruta_VenaY_Report = Carpeta & "VenaY_Report_" & Id_Local & ".bmp"
+            Ruta_VenaZ_Report = Carpeta & "VenaZ_Report_" & Id_Local & ".bmp"
+            Ruta_VenaY_Report_Extended = Carpeta & "VenaY_Report_Extended_" & Id_Local & ".bmp"
+            Ruta_VenaZ_Report_Extended = Carpeta & "VenaZ_Report_Extended_" & Id_Local & ".bmp"
+        End Sub
 
     End Class
 

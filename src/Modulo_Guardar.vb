@@ -285,11 +285,9 @@ Module Modulo_Guardar
     Public Sub Limpiar_Carpeta_Temporal()
 
         Dim file As String
-        For Each file In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\Fotos\general\Temporal", _
+        For Each file In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\Fotos\general\temporal", _
             FileIO.SearchOption.SearchAllSubDirectories, "*.*")
-            My.Computer.FileSystem.DeleteFile(file, _
-                FileIO.UIOption.OnlyErrorDialogs, _
-                    FileIO.RecycleOption.DeletePermanently)
+            My.Computer.FileSystem.DeleteFile(file)
         Next
 
     End Sub

@@ -670,7 +670,7 @@ Public Class Principal
         ' ignored.
         Dim Localizacion As String = Directorio + "\VirtualStore\Program Files (x86)\airflow"
         Try
-            My.Computer.FileSystem.DeleteDirectory(Localizacion, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.DoNothing)
+            My.Computer.FileSystem.DeleteDirectory(Localizacion, FileIO.DeleteDirectoryOption.DeleteAllContents)
         Catch ex As Exception
 
         End Try

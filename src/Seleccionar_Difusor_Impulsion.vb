@@ -138,7 +138,7 @@ Public Class Seleccionar_Difusor_Impulsion
             ' For example, family "F" and photo "p" load Ruta_Data\Fotos\F\p.bmp. An empty photo
             ' name gives "F\.bmp", and a missing file makes FromFile throw.
             RutaFoto = D_Nodo.Familia(0) & "\" & D_Nodo.RutaFoto & ".bmp"
-            Foto = System.Drawing.Image.FromFile(Ruta_Data & "\Fotos\" & RutaFoto)
+            Foto = System.Drawing.Image.FromFile((Ruta_Data & "\Fotos\" & RutaFoto).Replace("\", IO.Path.DirectorySeparatorChar))
             Seleccion = D_Nodo.Referencia
             Descripcion = D_Nodo.Producto(ValorIdioma)
         End If

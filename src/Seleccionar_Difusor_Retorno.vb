@@ -190,7 +190,7 @@ Public Class Seleccionar_Difusor_Retorno
             Else
                 FotoProducto = Dato.Familia(0) & "\" & Dato.Referencia & ".bmp"
             End If
-            Imagen = Image.FromFile(Ruta_Data & "\Fotos\" & FotoProducto)
+            Imagen = Image.FromFile((Ruta_Data & "\Fotos\" & FotoProducto).Replace("\", IO.Path.DirectorySeparatorChar))
             Familia_Text = Dato.Referencia
             Producto_Text = Dato.Producto(ValorIdioma)
         End If
