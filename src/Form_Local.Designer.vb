@@ -135,6 +135,7 @@ Partial Class Form_Local
         Me.PB_Vena_Z.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
         Me.PB_Vena_Z.TabIndex = 233
         Me.PB_Vena_Z.TabStop = False
+        Me.PB_Vena_Z.WaitOnLoad = True
         '
         'Ampliar_Planta
         '
@@ -243,6 +244,7 @@ Partial Class Form_Local
         Me.Pb_Vena_Y.Size = New System.Drawing.Size(312, 292)
         Me.Pb_Vena_Y.TabIndex = 234
         Me.Pb_Vena_Y.TabStop = False
+        Me.Pb_Vena_Y.WaitOnLoad = True
         '
         'IsoVelocidades_GroupBox
         '

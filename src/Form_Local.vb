@@ -112,8 +112,8 @@ Public Class Form_Local
         '-------------------                                                                                             'OK [03-07-2015]
         If Desactivar_Dibujo = False And Cargado = True Then                                                            'OK [03-07-2015]
             Call Module2.Dibujo(Local_En_Curso)                                                                         'OK [03-07-2015]
-            Pb_Vena_Y.ImageLocation = Local_En_Curso.Ruta_VenaY                                                         'OK [03-07-2015]
-            PB_Vena_Z.ImageLocation = Local_En_Curso.Ruta_VenaZ                                                         'OK [03-07-2015]
+            Pb_Vena_Y.ImageLocation = Local_En_Curso.Ruta_VenaY.Replace("\", IO.Path.DirectorySeparatorChar)                                                         'OK [03-07-2015]
+            PB_Vena_Z.ImageLocation = Local_En_Curso.Ruta_VenaZ.Replace("\", IO.Path.DirectorySeparatorChar)                                                         'OK [03-07-2015]
         End If
     End Sub
 #End Region

@@ -1,12 +1,19 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (ShapeContainer, Shape, LineShape), which is not
-' to be had here. Only the members the forms call. The container is a control whose region is
-' made of its visible lines, so it paints the separator lines and covers nothing else.
+' to be had here. Only the members the forms call. The container paints its visible lines, the
+' forms' separator lines, on the background of the control that holds it.
 Namespace Global.Microsoft.VisualBasic.PowerPacks
 
     Public Class ShapeContainer
         Inherits Control
 
         Private ReadOnly _Shapes As New ShapeCollection(Me)
+        Private Padre As Control
+
+        ' The container itself stays hidden, so it covers no control; its lines are painted on
+        ' the background of the control that holds it.
+        Public Sub New()
+            Visible = False
+        End Sub
 
         Public ReadOnly Property Shapes As ShapeCollection
             Get
@@ -15,24 +22,21 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         End Property
 
         Friend Sub Actualizar()
-            Dim Zona As New Region(Rectangle.Empty)
-            For Each Linea As LineShape In _Shapes
-                If Linea.Visible Then
-                    Dim Caja As Rectangle = Rectangle.FromLTRB(Math.Min(Linea.X1, Linea.X2), Math.Min(Linea.Y1, Linea.Y2), Math.Max(Linea.X1, Linea.X2), Math.Max(Linea.Y1, Linea.Y2))
-                    Caja.Inflate(Linea.BorderWidth, Linea.BorderWidth)
-                    Zona.Union(Caja)
-                End If
-            Next
-            Me.Region = Zona
-            Me.Invalidate()
+            If Padre IsNot Nothing Then Padre.Invalidate()
         End Sub
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Padre IsNot Nothing Then RemoveHandler Padre.Paint, AddressOf Pintar_Lineas
+            Padre = Parent
+            If Padre IsNot Nothing Then AddHandler Padre.Paint, AddressOf Pintar_Lineas
+        End Sub
+
+        Private Sub Pintar_Lineas(ByVal sender As Object, ByVal e As PaintEventArgs)
             For Each Linea As LineShape In _Shapes
                 If Linea.Visible Then
                     Using Lapiz As New Pen(Linea.BorderColor, Linea.BorderWidth)
-                        e.Graphics.DrawLine(Lapiz, Linea.X1, Linea.Y1, Linea.X2, Linea.Y2)
+                        e.Graphics.DrawLine(Lapiz, Left + Linea.X1, Top + Linea.Y1, Left + Linea.X2, Top + Linea.Y2)
                     End Using
                 End If
             Next
