@@ -203,9 +203,9 @@ Partial Public Class Form_Retorno
         ' Text that Simple reduces to empty is ignored, and the previous flow stays in place.
         If Simple(Q_Retorno_TextBox.Text, False) <> "" Then
             Local_En_Curso.Q_Total_Retorno = CSng(Simple(Q_Retorno_TextBox.Text, False))
-            ' Cleared whenever a non-empty flow is stored, whether or not a recalculation follows.
-            Local_En_Curso.CaudalRetorno_Defecto = False
             If Not Desactivar_Calculo Then
+                ' Only a flow the user types ends the default; the form's own write does not.
+                Local_En_Curso.CaudalRetorno_Defecto = False
                 Calcular_Formulario(False)
             End If
         End If
