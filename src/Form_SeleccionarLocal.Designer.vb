@@ -222,6 +222,9 @@ Partial Class Form_SeleccionarLocal
         'Herramientas_ToolStrip
         '
         Me.Herramientas_ToolStrip.Dock = System.Windows.Forms.DockStyle.None
+        ' .NET lays out a ToolStrip in a vertical ToolStripPanel vertically; Mono keeps it horizontal
+        ' and the panel then takes the width of the tree.
+        Me.Herramientas_ToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.VerticalStackWithOverflow
         Me.Herramientas_ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Ver_ToolStrip, Me.ToolStripSeparator3, Me.AddZona_ToolStrip, Me.AddLocal_ToolStrip, Me.Borrar_ToolStrip, Me.ToolStripSeparator2, Me.Subir_ToolStrip, Me.Bajar_ToolStrip, Me.ToolStripSeparator5, Me.Renombrar_ToolStrip, Me.ToolStripSeparator4, Me.Cortar_ToolStrip, Me.Copiar_ToolStrip, Me.Pegar_ToolStrip, Me.toolStripSeparator1, Me.Validar_ToolStrip})
         Me.Herramientas_ToolStrip.Location = New System.Drawing.Point(0, 3)
         Me.Herramientas_ToolStrip.Name = "Herramientas_ToolStrip"

@@ -144,10 +144,11 @@ Public Class Form_SeleccionarLocal
                 Next
             Next
         End If
-        ' Expansion and focus wait until Cargado is set.
+        ' Expansion waits until Cargado is set. Focus is left to Seleccion_Inical, which every caller
+        ' runs next: a tree focused with no node selected selects its first node, and AfterSelect
+        ' would then overwrite Proyecto.Seleccion before it is restored.
         If Cargado = True Then
             TreeView1.ExpandAll()
-            TreeView1.Select()
         End If
         Pro = Nothing
     End Sub

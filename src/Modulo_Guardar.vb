@@ -19,7 +19,7 @@ Module Modulo_Guardar
         End While
         j = i - 1
         i = Ruta.Length - 1
-        While i >= 0 AndAlso Ruta(i) <> "\"
+        While i >= 0 AndAlso Ruta(i) <> "\" AndAlso Ruta(i) <> IO.Path.DirectorySeparatorChar
             i -= 1
         End While
         K = i + 1
@@ -34,7 +34,7 @@ Module Modulo_Guardar
         Dim i, j, K As Integer
         Dim Carpeta As String = ""
         i = Ruta.Length - 1
-        While i >= 0 AndAlso Ruta(i) <> "\"
+        While i >= 0 AndAlso Ruta(i) <> "\" AndAlso Ruta(i) <> IO.Path.DirectorySeparatorChar
             i -= 1
         End While
 
