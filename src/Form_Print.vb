@@ -211,29 +211,31 @@ Public Class Form_Print
             Next
         Next
 
-        DataGridView1.DataSource = Tabla
-
-        DataGridView1.Columns(9).Visible = False
-        DataGridView1.Columns(10).Visible = False
-
-        DataGridView1.Columns(0).ReadOnly = False
-
-        ' Only the checkbox column stays editable. Column 10 is hidden and left as it is.
-        For i As Integer = 1 To 9
-
-            DataGridView1.Columns(i).ReadOnly = True
-
-        Next
-
         If Proyecto.Zonas_Activadas = False Then
 
             ' Removing the zone-name column shifts every later column down by one: the type text
             ' moves from 3 to 2, Id_Zona from 9 to 8 and Id_Local from 10 to 9.
             ' Button_Imprimir_Click reads the cells by these shifted positions, so the column
-            ' order here and there must change together.
+            ' order here and there must change together. It is removed before binding, because
+            ' Mono's grid does not follow a column removed from a bound table.
             Tabla.Columns.RemoveAt(1)
 
         End If
+
+        DataGridView1.DataSource = Tabla
+
+        DataGridView1.Columns("Id_Zona").Visible = False
+        DataGridView1.Columns("Id_Local").Visible = False
+
+        DataGridView1.Columns(0).ReadOnly = False
+
+        ' Only the checkbox column stays editable. The last column, Id_Local, is hidden and left
+        ' as it is.
+        For i As Integer = 1 To Tabla.Columns.Count - 2
+
+            DataGridView1.Columns(i).ReadOnly = True
+
+        Next
 
     End Sub
 

@@ -196,8 +196,8 @@ Partial Module Module1
                 Case 3 : Brocha.Color = Calc_Color_Iso3
             End Select
 
-            For i = 1 To Contador_Columnas
-                For j = 1 To Contador_Filas
+            For i = Primera_Columna To Contador_Columnas
+                For j = Primera_Fila To Contador_Filas
                     For dir = 1 To Numero_Direcciones
                         If Vena(i, j, Indice_Direcciones(dir)) Is Nothing OrElse Vena(i, j, Indice_Direcciones(dir)).Iteraciones = 0 Then Continue For
                         With Vena(i, j, Indice_Direcciones(dir))

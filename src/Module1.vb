@@ -43,6 +43,7 @@ Partial Module Module1
     Dim Escala_circulo As Integer
     Dim Contador_Columnas As Integer
     Dim Contador_Filas As Integer
+    Dim Primera_Columna, Primera_Fila As Integer
     Dim Indice_Direcciones(2) As Integer
     Dim Numero_Direcciones As Integer
     Dim Distancia As Single
@@ -319,8 +320,8 @@ Partial Module Module1
 
     End Sub
     ''' <summary>
-    ''' This chooses what the section shows: only the first row when rows are shown, only the first
-    ''' column otherwise, and only the jet directions lying in that plane. a is |cos| of the
+    ''' This chooses what the section shows: only the row chosen in Form_Local (NumeroFilaColumna)
+    ''' when rows are shown, only the chosen column otherwise, and only the jet directions lying in that plane. a is |cos| of the
     ''' orientation; the code treats a = 1 as aligned with X and a = 0 as aligned with Y. These are
     ''' exact comparisons, so any other angle matches neither. If Impulsion_Activa is false, or
     ''' Direcciones is not 1 to 4, the counts and indices keep their previous values.
@@ -330,11 +331,11 @@ Partial Module Module1
         Dim Pendiente As Single
         If Local_En_Curso.Impulsion_Activa Then
             If Local_En_Curso.VisualizarFilas Then
-                Contador_Columnas = Parametros_Impulsion.N_ColumnaX
-                Contador_Filas = 1
+                Primera_Columna = 1 : Contador_Columnas = Parametros_Impulsion.N_ColumnaX
+                Primera_Fila = Local_En_Curso.NumeroFilaColumna : Contador_Filas = Local_En_Curso.NumeroFilaColumna
             Else
-                Contador_Columnas = 1
-                Contador_Filas = Parametros_Impulsion.N_LineaY
+                Primera_Columna = Local_En_Curso.NumeroFilaColumna : Contador_Columnas = Local_En_Curso.NumeroFilaColumna
+                Primera_Fila = 1 : Contador_Filas = Parametros_Impulsion.N_LineaY
             End If
             Pendiente = Parametros_Impulsion.Orientacion_General * Conv_Radian
             a = Abs(Cosinus(Pendiente))
@@ -468,8 +469,8 @@ Partial Module Module1
             ' This loops only over the rows, columns and directions chosen by
             ' Determinar_Filas_Dibujar_Seccion, which must run first. Valor is the marker's X when
             ' rows are shown and its Y otherwise.
-            For i = 1 To Contador_Columnas
-                For j = 1 To Contador_Filas
+            For i = Primera_Columna To Contador_Columnas
+                For j = Primera_Fila To Contador_Filas
                     For dir = 1 To Numero_Direcciones
                         If Local_En_Curso.VisualizarFilas Then
                             Valor = Resultados_Impulsion.X_max(i, j, Indice_Direcciones(dir))

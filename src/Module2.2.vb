@@ -190,8 +190,8 @@ Partial Module Module2
                 Case 3 : Brocha.Color = Calc_Color_Iso3
             End Select
 
-            For x_columna = 1 To Contador_Columnas
-                For y_filas = 1 To Contador_Filas
+            For x_columna = Primera_Columna To Contador_Columnas
+                For y_filas = Primera_Fila To Contador_Filas
                     For Contador_Direcciones = 1 To Numero_Direcciones
                         If Vena(x_columna, y_filas, Indice_Direcciones(Contador_Direcciones)) Is Nothing OrElse Vena(x_columna, y_filas, Indice_Direcciones(Contador_Direcciones)).Iteraciones = 0 Then Continue For
                         With Vena(x_columna, y_filas, Indice_Direcciones(Contador_Direcciones))

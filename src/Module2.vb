@@ -35,6 +35,7 @@ Module Module2
     Private Escala_circulo As Integer
     Private Contador_Columnas As Integer
     Private Contador_Filas As Integer
+    Private Primera_Columna, Primera_Fila As Integer
     Private Numero_Direcciones As Integer
     Private Indice_Direcciones(2) As Integer
     Private Distancia As Single
@@ -281,18 +282,18 @@ Module Module2
 
     ''' <summary>
     ''' Sets the loop bounds that Dibujar_Velocidad_Max_Seccion reads. The rows view uses every
-    ''' column of row 1. The other view uses every row of column 1. It must run before the section
-    ''' is drawn.
+    ''' column of the row chosen in Form_Local (NumeroFilaColumna). The other view uses every row of
+    ''' the chosen column. It must run before the section is drawn.
     ''' </summary>
     Private Sub Determinar_Filas_Dibujar_Seccion(ByVal Local As Estructura_Local)
         Dim angulo_impulsion, seno_impulsion As Single
         If Local.Impulsion_Activa Then
             If Local.VisualizarFilas Then
-                Contador_Columnas = Local.Parametros_Impulsion_Local.N_ColumnaX
-                Contador_Filas = 1
+                Primera_Columna = 1 : Contador_Columnas = Local.Parametros_Impulsion_Local.N_ColumnaX
+                Primera_Fila = Local.NumeroFilaColumna : Contador_Filas = Local.NumeroFilaColumna
             Else
-                Contador_Columnas = 1
-                Contador_Filas = Local.Parametros_Impulsion_Local.N_LineaY
+                Primera_Columna = Local.NumeroFilaColumna : Contador_Columnas = Local.NumeroFilaColumna
+                Primera_Fila = 1 : Contador_Filas = Local.Parametros_Impulsion_Local.N_LineaY
             End If
             angulo_impulsion = Local.Parametros_Impulsion_Local.Orientacion_General * Conv_Radian  'radianes
             seno_impulsion = Abs(Cosinus(angulo_impulsion))
@@ -392,8 +393,8 @@ Module Module2
         Dim x_columna, y_filas, Contador_Direcciones As Integer
         Dim c As Single
         If Local.Resultados_Impulsion_Local.Vel_max > 0 Then
-            For x_columna = 1 To Contador_Columnas
-                For y_filas = 1 To Contador_Filas
+            For x_columna = Primera_Columna To Contador_Columnas
+                For y_filas = Primera_Fila To Contador_Filas
                     For Contador_Direcciones = 1 To Numero_Direcciones
                         ' The horizontal axis of the section is X in the rows view and Y
                         ' otherwise. This matches the Longitud chosen in Preparacion_Dibujo.

@@ -190,8 +190,8 @@ Partial Module Module3
                 Case 3 : Brocha.Color = Calc_Color_Iso3
             End Select
 
-            For px = 1 To Contador_Columnas
-                For py = 1 To Contador_Filas
+            For px = Primera_Columna To Contador_Columnas
+                For py = Primera_Fila To Contador_Filas
                     For i = 1 To Numero_Direcciones
                         If Vena(px, py, Indice_Direcciones(i)) Is Nothing OrElse Vena(px, py, Indice_Direcciones(i)).Iteraciones = 0 Then Continue For
                         With Vena(px, py, Indice_Direcciones(i))

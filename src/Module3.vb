@@ -40,6 +40,7 @@ Partial Module Module3
     Private Cte As Single
     Private Escala_circulo As Integer
     Private Contador_Columnas, Contador_Filas, Numero_Direcciones As Integer
+    Private Primera_Columna, Primera_Fila As Integer
     Private Distancia As Single
     Private Rectangulo As RectangleF
     Private X1 As Integer
@@ -210,14 +211,14 @@ Partial Module Module3
         If Local_En_Curso.Impulsion_Activa Then
 
 
-            ' Rows view walks every column of the first row. Columns view walks every row of the
-            ' first column.
+            ' Rows view walks every column of the row chosen in Form_Local (NumeroFilaColumna).
+            ' Columns view walks every row of the chosen column.
             If Local_En_Curso.VisualizarFilas = True Then
-                Contador_Columnas = Parametros_Impulsion.N_ColumnaX
-                Contador_Filas = 1
+                Primera_Columna = 1 : Contador_Columnas = Parametros_Impulsion.N_ColumnaX
+                Primera_Fila = Local_En_Curso.NumeroFilaColumna : Contador_Filas = Local_En_Curso.NumeroFilaColumna
             Else
-                Contador_Columnas = 1
-                Contador_Filas = Parametros_Impulsion.N_LineaY
+                Primera_Columna = Local_En_Curso.NumeroFilaColumna : Contador_Columnas = Local_En_Curso.NumeroFilaColumna
+                Primera_Fila = 1 : Contador_Filas = Parametros_Impulsion.N_LineaY
             End If
 
             Orientacion_Radianes = Parametros_Impulsion.Orientacion_General * Conv_Radian
@@ -336,8 +337,8 @@ Partial Module Module3
             Dim px, py, i As Integer
             Dim XMaxDir As Single
 
-            For px = 1 To Contador_Columnas
-                For py = 1 To Contador_Filas
+            For px = Primera_Columna To Contador_Columnas
+                For py = Primera_Fila To Contador_Filas
                     For i = 1 To Numero_Direcciones
 
                         If Local_En_Curso.VisualizarFilas Then
