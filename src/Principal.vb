@@ -252,7 +252,7 @@ Public Class Principal
         cmdDelete.ExecuteNonQuery()
 
         'Actualizar Informacion
-        Dim cmdImprimir As New OleDbCommand(Imprimir_Local(Proyecto.Lista_Zonas.Item(Proyecto.Seleccion.Id_Zona), Local_En_Curso, Impulsion), dBConnection)
+        Dim cmdImprimir As New OleDbCommand(Imprimir_Local(Proyecto.Lista_Zonas.First(Function(Z) Z.Id_Zona = Proyecto.Seleccion.Id_Zona), Local_En_Curso, Impulsion), dBConnection)
         cmdImprimir.ExecuteNonQuery()
 
         dBConnection.Close()
@@ -442,8 +442,8 @@ Public Class Principal
             Local_En_Curso = Nothing
             ' Picks the first local of the first zone that has any. Id_Zona is advanced once more
             ' after the match, hence the -1 below. For example, if zone 0 is empty and zone 1 has
-            ' locals, the loop ends with Id_Zona = 2 and the selection stores 1. If no zone has a
-            ' local, Item runs past the end of the list and throws.
+            ' locals, the loop ends with Id_Zona = 2 and the selection stores the Id of zone 1. If no
+            ' zone has a local, Item runs past the end of the list and throws.
             Do While Local_En_Curso Is Nothing
                 If Proyecto.Lista_Zonas.Item(Id_Zona).Listado_Locales.Count > 0 Then
                     Local_En_Curso = Proyecto.Lista_Zonas.Item(Id_Zona).Listado_Locales.First
@@ -452,7 +452,7 @@ Public Class Principal
             Loop
             With Proyecto.Seleccion
                 .Zona_Seleccionada = False
-                .Id_Zona = Id_Zona - 1
+                .Id_Zona = Proyecto.Lista_Zonas.Item(Id_Zona - 1).Id_Zona
                 .Id_Local = Local_En_Curso.Id_Local
             End With
             Label_Local.Text = Local_En_Curso.Nombre_Local
