@@ -405,9 +405,9 @@ Partial Public Class Form_Impulsion
                 If dif.Flujo_TurbulentoActivado Then
                     dif.Direcciones_Activas = 2
                 ElseIf dif.Factor_Vias = 0 Then
-                    dif.Direcciones_Activas = 1
-                ElseIf dif.Factor_Vias = Parametros_Impulsion.Altura_Nominal Then
                     dif.Direcciones_Activas = -1
+                ElseIf dif.Factor_Vias = Parametros_Impulsion.Altura_Nominal Then
+                    dif.Direcciones_Activas = 1
                 Else
                     dif.Direcciones_Activas = 2
                 End If
@@ -425,9 +425,9 @@ Partial Public Class Form_Impulsion
         Actualizar_Dibujo(False)
     End Sub
     Private Sub V_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles V_NumericUpDown.ValueChanged
-        ' Only wall grilles store this value as Orientacion_Vertical. Other types store it in
-        ' Orientacion_Horizontal_Verano.
-        If Plantilla_Impulsion.Tipo_Difusion = "Rejillas (pared)" Then
+        ' Grilles, the types that show this control, store the value as Orientacion_Vertical, which
+        ' the jet and the report read. Other types store it in Orientacion_Horizontal_Verano.
+        If Plantilla_Impulsion.Tipo_Difusion = "Rejillas (pared)" Or Plantilla_Impulsion.Tipo_Difusion = "Rejillas (consola)" Then
             Parametros_Impulsion.Orientacion_Vertical = V_NumericUpDown.Value
         Else
             Parametros_Impulsion.Orientacion_Horizontal_Verano = V_NumericUpDown.Value

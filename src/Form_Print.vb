@@ -174,7 +174,7 @@ Public Class Form_Print
                         Dim Dimensiones As String = .Parametros_Retorno_Local.Longitud_Nominal_Retorno & " x " & .Parametros_Retorno_Local.Altura_Nominal_Retorno
                         If .Plantilla_Retorno_Local.Altura_Desactivada_Retorno = True Then Dimensiones = .Parametros_Retorno_Local.Longitud_Nominal_Retorno
                         Fila(6) = .Plantilla_Retorno_Local.Referencia_retorno & " " & Dimensiones
-                        Fila(7) = dP_Limitado(.Resultados_Retorno_Local.dP_Retorno(0), True)
+                        Fila(7) = dP_Limitado(.Resultados_Retorno_Local.dP_Retorno(0), .Plantilla_Retorno_Local.Tipo_Difusion_Retorno)
                         Dim L_Retorno As Single
 
                         If My.Settings.Print_Proyecto_Lp = False Then

@@ -31,7 +31,7 @@ Public Class Form_Proyecto
     ''' </summary>
     Private Sub Form_Proyecto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Principal.Enabled = True
-        FormSeleccion_AbiertoEnProyecto = True
+        FormSeleccion_AbiertoEnProyecto = False
         MiSeleccion.Actualizar_TreeView()
         MiSeleccion.Seleccion_Inical()
         Principal.Actualizar_Tab()
@@ -136,7 +136,7 @@ Public Class Form_Proyecto
                             TextoDifusores = .Parametros_Retorno_Local.Longitud_Nominal_Retorno
                         End If
                         myRowRet(5) = .Plantilla_Retorno_Local.Referencia_retorno & " " & TextoDifusores
-                        myRowRet(6) = dP_Limitado(.Resultados_Retorno_Local.dP_Retorno(0), True)
+                        myRowRet(6) = dP_Limitado(.Resultados_Retorno_Local.dP_Retorno(0), .Plantilla_Retorno_Local.Tipo_Difusion_Retorno)
                         If My.Settings.Print_Proyecto_Lp = False Then
                             If My.Settings.Print_Proyecto_NR = False Then
                                 NivelRetorno = .Resultados_Retorno_Local.Lw_dBA_Total_Retorno(0)

@@ -302,11 +302,12 @@ Public Class Form_SeleccionarLocal
         'PASO 1: ELIMINAR EN MEMORIA
         'Esta función elimina el local o zona seleccionada. 
         Dim Seleccion As Estructura_Seleccion = Proyecto.Seleccion
-        'Elimino en memoria. Las variables deben ser 3 idiomas:
-        Dim ConfirmacionES(2) As String
+        'Elimino en memoria. Las variables deben ser 4 idiomas:
+        Dim ConfirmacionES(3) As String
         ConfirmacionES(0) = "Confirma que quiere eliminar: "
         ConfirmacionES(1) = "Confirmez que vous souhaitez éliminer: "
         ConfirmacionES(2) = "Please confirm you want to delete : "
+        ConfirmacionES(3) = "Bevestig dat u wilt verwijderen: "
 
         If Seleccion.Zona_Seleccionada = True Then
             If Proyecto.Lista_Zonas.Count > 1 Then

@@ -110,7 +110,7 @@ Module Module_Imprimir
                     Row_Temporal(3) = Math.Round(Local_A_Evaluar.Q_Total_Retorno, 0)  'Q
                     Row_Temporal(4) = Local_A_Evaluar.Parametros_Retorno_Local.Numero_Difusores_Retorno  'N_Dif
                     Row_Temporal(5) = Local_A_Evaluar.ReferenciaCompletaRetorno  'Referencia
-                    Row_Temporal(6) = dP_LimitadoSinUnidad(Local_A_Evaluar.Resultados_Retorno_Local.dP_Retorno(0), True) 'dP
+                    Row_Temporal(6) = dP_LimitadoSinUnidad(Local_A_Evaluar.Resultados_Retorno_Local.dP_Retorno(0), Local_A_Evaluar.Plantilla_Retorno_Local.Tipo_Difusion_Retorno) 'dP
 
 
                     If My.Settings.Print_Proyecto_Lp = False Then 'quiere decir LwA

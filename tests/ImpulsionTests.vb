@@ -25,4 +25,26 @@ Public Class ImpulsionTests
         Assert.NotNull(MiImpulsion.Imagen_PictureBox.Image)
     End Sub
 
+    <Fact>
+    Public Sub Un_difusor_lineal_conserva_su_sentido_al_volver_a_la_configuracion_1()
+        ImpulsionTests.Seleccionar_Impulsion(3)
+        Dim Difusor As Estructure_Difusor = Local_En_Curso.Difusores(0)
+        Try
+            ' All the slot's ways to one side, then configuration 3 and back to 1.
+            MiImpulsion.Columna_ComboBox.SelectedItem = "1"
+            MiImpulsion.Fila_ComboBox.SelectedItem = "1"
+            MiImpulsion.TrackBar_Direccion.Value = MiImpulsion.TrackBar_Direccion.Maximum
+            Assert.Equal(1, Difusor.Direcciones_Activas)
+            MiImpulsion.IV_TrackBar.Value = 3
+            MiImpulsion.IV_TrackBar.Value = 1
+            Assert.Equal(1, Difusor.Direcciones_Activas)
+            MiImpulsion.TrackBar_Direccion.Value = 0
+            MiImpulsion.IV_TrackBar.Value = 3
+            MiImpulsion.IV_TrackBar.Value = 1
+            Assert.Equal(-1, Difusor.Direcciones_Activas)
+        Finally
+            MiImpulsion.TrackBar_Direccion.Value = 1
+        End Try
+    End Sub
+
 End Class
