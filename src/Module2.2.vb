@@ -15,36 +15,8 @@ Partial Module Module2
             dibujo_Y.DrawLine(Lapiz_Pared(3), .Profundidad_Local, 0, .Profundidad_Local, .Anchura_Local)
             dibujo_Y.DrawLine(Lapiz_Pared(4), 0, 0, .Profundidad_Local, 0)
 
-            'Ejes: X debajo de la pared 4 e Y a la izquierda de la pared 1, separados Cte
-            Cte = 2 * Unidad
-            dibujo_Y.DrawLine(Lapiz_Coordenadas, 0, -Cte, .Profundidad_Local + 4 * Unidad, -Cte)
-            dibujo_Y.DrawLine(Lapiz_Coordenadas, -Cte, 0, -Cte, .Anchura_Local + 4 * Unidad)
-
-            ' Paso de las marcas: el primero de Paso_Posible (el 0 cierra la lista) que mide al menos
-            ' dos veces el numero mas largo, contando 2.5 Unidad por cifra.
-            Longitud_Texto = Len(CStr(Int(Math.Max(.Profundidad_Local, .Anchura_Local)))) * 2.5 * Unidad
-            I_Paso = 0
-            Do While Paso_Posible(I_Paso + 1) <> 0 And Paso_Posible(I_Paso) < 2 * Longitud_Texto
-                I_Paso += 1
-            Loop
-            Paso = Paso_Posible(I_Paso)
-
-            ' Marcas y textos van entre los dos giros de Y, para que las letras no salgan
-            ' invertidas; dentro del giro la coordenada Y cambia de signo.
-            dibujo_Y.ScaleTransform(1, -1)
-            For X1 = 0 To Int(.Profundidad_Local / Paso)
-                Distancia = X1 * Paso
-                dibujo_Y.DrawLine(Lapiz_A, Distancia, Cte, Distancia, Cte + Unidad)
-                dibujo_Y.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, Distancia - Len(CStr(Distancia)) * 1.25 * Unidad, Cte + Unidad)
-            Next
-            For X1 = 1 To Int(.Anchura_Local / Paso)
-                Distancia = X1 * Paso
-                dibujo_Y.DrawLine(Lapiz_A, -Cte, -Distancia, -Cte - Unidad, -Distancia)
-                dibujo_Y.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, -Cte - Unidad - Len(CStr(Distancia)) * 2.5 * Unidad, -Distancia - 2.5 * Unidad)
-            Next
-            dibujo_Y.DrawString("X", TipoLetra, Brushes.Black, .Profundidad_Local + 4.5 * Unidad, Cte - 2.5 * Unidad)
-            dibujo_Y.DrawString("Y", TipoLetra, Brushes.Black, -Cte - 1.25 * Unidad, -.Anchura_Local - 9 * Unidad)
-            dibujo_Y.ScaleTransform(1, -1)
+            'Ejes: X debajo de la pared 4 e Y a la izquierda de la pared 1
+            Dibujar_Ejes(dibujo_Y, .Profundidad_Local, .Anchura_Local, "X", "Y")
         End With
     End Sub
 
@@ -73,33 +45,45 @@ Partial Module Module2
             dibujo_Z.DrawLine(Lapiz_Pared(Pared_Inicio), 0, 0, 0, .Altura_Local)
             dibujo_Z.DrawLine(Lapiz_Pared(Pared_Final), Longitud, 0, Longitud, .Altura_Local)
 
-            'Ejes: el horizontal debajo del suelo y Z a la izquierda, separados Cte
-            Cte = 2 * Unidad
-            dibujo_Z.DrawLine(Lapiz_Coordenadas, 0, -Cte, Longitud + 4 * Unidad, -Cte)
-            dibujo_Z.DrawLine(Lapiz_Coordenadas, -Cte, 0, -Cte, .Altura_Local + 4 * Unidad)
-
-            Longitud_Texto = Len(CStr(Int(Math.Max(Longitud, .Altura_Local)))) * 2.5 * Unidad
-            I_Paso = 0
-            Do While Paso_Posible(I_Paso + 1) <> 0 And Paso_Posible(I_Paso) < 2 * Longitud_Texto
-                I_Paso += 1
-            Loop
-            Paso = Paso_Posible(I_Paso)
-
-            dibujo_Z.ScaleTransform(1, -1)
-            For X1 = 0 To Int(Longitud / Paso)
-                Distancia = X1 * Paso
-                dibujo_Z.DrawLine(Lapiz_A, Distancia, Cte, Distancia, Cte + Unidad)
-                dibujo_Z.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, Distancia - Len(CStr(Distancia)) * 1.25 * Unidad, Cte + Unidad)
-            Next
-            For X1 = 1 To Int(.Altura_Local / Paso)
-                Distancia = X1 * Paso
-                dibujo_Z.DrawLine(Lapiz_A, -Cte, -Distancia, -Cte - Unidad, -Distancia)
-                dibujo_Z.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, -Cte - Unidad - Len(CStr(Distancia)) * 2.5 * Unidad, -Distancia - 2.5 * Unidad)
-            Next
-            dibujo_Z.DrawString(Eje, TipoLetra, Brushes.Black, Longitud + 4.5 * Unidad, Cte - 2.5 * Unidad)
-            dibujo_Z.DrawString("Z", TipoLetra, Brushes.Black, -Cte - 1.25 * Unidad, -.Altura_Local - 9 * Unidad)
-            dibujo_Z.ScaleTransform(1, -1)
+            'Ejes: el horizontal debajo del suelo y Z a la izquierda
+            Dibujar_Ejes(dibujo_Z, Longitud, .Altura_Local, Eje, "Z")
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Dibuja los dos ejes graduados fuera de un dibujo de Largo por Alto: el horizontal debajo y
+    ''' el vertical a la izquierda, separados Cte, con sus nombres. El paso de las marcas es el
+    ''' primero de Paso_Posible (el 0 cierra la lista) que mide al menos dos veces el numero mas
+    ''' largo, contando 2.5 Unidad por cifra.
+    ''' </summary>
+    Private Sub Dibujar_Ejes(ByVal Dibujo As Graphics, ByVal Largo As Single, ByVal Alto As Single, ByVal Eje_Horizontal As String, ByVal Eje_Vertical As String)
+        Cte = 2 * Unidad
+        Dibujo.DrawLine(Lapiz_Coordenadas, 0, -Cte, Largo + 4 * Unidad, -Cte)
+        Dibujo.DrawLine(Lapiz_Coordenadas, -Cte, 0, -Cte, Alto + 4 * Unidad)
+
+        Longitud_Texto = Len(CStr(Int(Math.Max(Largo, Alto)))) * 2.5 * Unidad
+        I_Paso = 0
+        Do While Paso_Posible(I_Paso + 1) <> 0 And Paso_Posible(I_Paso) < 2 * Longitud_Texto
+            I_Paso += 1
+        Loop
+        Paso = Paso_Posible(I_Paso)
+
+        ' Marcas y textos van entre los dos giros verticales, para que las letras no salgan
+        ' invertidas; dentro del giro la coordenada Y cambia de signo.
+        Dibujo.ScaleTransform(1, -1)
+        For X1 = 0 To Int(Largo / Paso)
+            Distancia = X1 * Paso
+            Dibujo.DrawLine(Lapiz_A, Distancia, Cte, Distancia, Cte + Unidad)
+            Dibujo.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, Distancia - Len(CStr(Distancia)) * 1.25 * Unidad, Cte + Unidad)
+        Next
+        For X1 = 1 To Int(Alto / Paso)
+            Distancia = X1 * Paso
+            Dibujo.DrawLine(Lapiz_A, -Cte, -Distancia, -Cte - Unidad, -Distancia)
+            Dibujo.DrawString(CStr(Distancia), TipoLetra, Brushes.Black, -Cte - Unidad - Len(CStr(Distancia)) * 2.5 * Unidad, -Distancia - 2.5 * Unidad)
+        Next
+        Dibujo.DrawString(Eje_Horizontal, TipoLetra, Brushes.Black, Largo + 4.5 * Unidad, Cte - 2.5 * Unidad)
+        Dibujo.DrawString(Eje_Vertical, TipoLetra, Brushes.Black, -Cte - 1.25 * Unidad, -Alto - 9 * Unidad)
+        Dibujo.ScaleTransform(1, -1)
     End Sub
 
     ''' <summary>
