@@ -25,4 +25,17 @@ Public Class ParametrosTests
         Assert.Equal(0, Global.e_Flow.My.MySettings.Default.ValorIdiomaSetting)
     End Sub
 
+    <Fact>
+    Public Sub Las_opciones_aceptadas_se_leen_de_nuevo_tras_guardarlas()
+        Try
+            Elegir_Idioma(Function(p) p.English_RadioButton)
+            Global.e_Flow.My.MySettings.Default.Save()
+            Global.e_Flow.My.MySettings.Default.Reload()
+            Assert.Equal(2, Global.e_Flow.My.MySettings.Default.ValorIdiomaSetting)
+        Finally
+            Elegir_Idioma(Function(p) p.Espanol_RadioButton)
+            Global.e_Flow.My.MySettings.Default.Save()
+        End Try
+    End Sub
+
 End Class
