@@ -121,9 +121,12 @@ Public Class Form_DatoLocal
     'NOMBRE LOCAL
 
     Private Sub Nombre_Local_TextBox_Validated(sender As Object, e As System.EventArgs) Handles Nombre_Local_TextBox.Validated
-        ' An empty name is not accepted; the stored name is restored. A new name is stored without
-        ' apostrophes, as the tree rename does, and is also pushed to the selection list and the
-        ' main window label.
+        ' Only a name the user typed is taken: the box also loses focus when another room or
+        ' project is loaded. An empty name is not accepted; the stored name is restored. A new
+        ' name is stored without apostrophes, as the tree rename does, and is also pushed to the
+        ' selection list and the main window label.
+        If Not Nombre_Local_TextBox.Modified Then Return
+        Nombre_Local_TextBox.Modified = False
         If Nombre_Local_TextBox.Text <> "" Then
             Local_En_Curso.Nombre_Local = Quitar_Comas(Nombre_Local_TextBox.Text)
             MiSeleccion.Renombrar_Local(Local_En_Curso.Id_Local)

@@ -26,6 +26,7 @@ Public Class ImprimirTests
     Private Shared Sub Nombrar_Local(ByVal Nombre As String)
         ProgramaFixture.Principal.Tab_Local.SelectedIndex = 0
         MisDatosLocal.Nombre_Local_TextBox.Text = Nombre
+        MisDatosLocal.Nombre_Local_TextBox.Modified = True
         GetType(Control).GetMethod("OnValidated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MisDatosLocal.Nombre_Local_TextBox, {EventArgs.Empty})
     End Sub
 

@@ -88,4 +88,38 @@ Public Class ProyectoTests
         Proyecto_Nuevo()
     End Sub
 
+    <Fact>
+    Public Sub Abrir_con_el_nombre_del_local_enfocado_no_lo_cambia()
+        Dim Ventana = ProgramaFixture.Principal
+        Dim Ruta As String = Ruta_Nueva()
+        Proyecto_Nuevo()
+        MiSeleccion.AddLocal_ToolStrip.PerformClick()
+        ' The new room is saved with its Impulsión tab shown, so opening it changes the tab.
+        ImpulsionTests.Seleccionar_Impulsion(2)
+        Dim Nombres = Proyecto.Lista_Zonas(0).Listado_Locales.Select(Function(L) L.Nombre_Local).ToList()
+        Aceptar_Dialogo(Ventana.Guardar_Dialog, Ruta)
+
+        ' Right after New nothing has changed, though the name box loses focus.
+        Ventana.ToolStripButton2.PerformClick()
+        Ventana.Tab_Local.SelectedIndex = 0
+        MisDatosLocal.Nombre_Local_TextBox.Focus()
+        Application.DoEvents()
+        MisDatosLocal.Altura_Local_TextBox.Focus()
+        Application.DoEvents()
+        Assert.False(Detectar_Cambio())
+
+        ' The command-line open, as Principal_Load makes it, while the name box has the focus.
+        MisDatosLocal.Nombre_Local_TextBox.Focus()
+        Application.DoEvents()
+        Abrir_Proyecto(Ruta)
+        Assert.Equal(Nombres, Proyecto.Lista_Zonas(0).Listado_Locales.Select(Function(L) L.Nombre_Local).ToList())
+        Assert.Equal(Nombres(1), Ventana.Label_Local.Text)
+        Assert.Equal(1, Ventana.Tab_Local.SelectedIndex)
+        Assert.NotNull(MiSeleccion.Nodo_Local_Id(Local_En_Curso.Id_Local))
+        Ventana.Tab_Local.SelectedIndex = 0
+        Assert.Equal(Nombres(1), MisDatosLocal.Nombre_Local_TextBox.Text)
+
+        Proyecto_Nuevo()
+    End Sub
+
 End Class
