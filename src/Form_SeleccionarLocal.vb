@@ -4,6 +4,10 @@ Public Class Form_SeleccionarLocal
     Dim Portapapeles_Zonas As Estructura_Zona
     Dim Portapapeles_Local As Estructura_Local
     Dim Seleccion_Renombrar As Estructura_Seleccion = Nothing
+    ' True while Actualizar_TreeView rebuilds the tree. Mono moves the selection as the old nodes
+    ' are cleared; that AfterSelect must not change Proyecto.Seleccion, which Seleccion_Inical
+    ' restores next.
+    Dim Reconstruyendo As Boolean
 
     Private Sub Seleccionar_local_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dock = DockStyle.Fill
@@ -122,6 +126,7 @@ Public Class Form_SeleccionarLocal
     End Sub
     Sub Actualizar_TreeView()
         Dim Pro As Estructura_Proyecto = Proyecto
+        Reconstruyendo = True
         TreeView1.Nodes.Clear()
 
         If Pro.Zonas_Activadas = True Then
@@ -150,6 +155,7 @@ Public Class Form_SeleccionarLocal
         If Cargado = True Then
             TreeView1.ExpandAll()
         End If
+        Reconstruyendo = False
         Pro = Nothing
     End Sub
     Sub Seleccion_Inical()
@@ -164,7 +170,7 @@ Public Class Form_SeleccionarLocal
     End Sub
 
     Private Sub TreeView1_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
-        Actualizar_Seleccion()
+        If Not Reconstruyendo Then Actualizar_Seleccion()
     End Sub
     Private Sub SinZonas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SinZonas_ContextMenu.Click, SinZonas_ToolStrip.Click
         Dim Sigue As Boolean = True
@@ -320,6 +326,9 @@ Public Class Form_SeleccionarLocal
                     Proyecto.Lista_Zonas.Remove(Zona_Con_Id(Seleccion.Id_Zona))
                     Nodo_Zona_Seleccionada.Remove()
                 End If
+                ' Mono selects no node when the removed one was the last; the last node left is
+                ' taken then, here and for a local below.
+                If TreeView1.SelectedNode Is Nothing Then TreeView1.SelectedNode = TreeView1.Nodes(TreeView1.Nodes.Count - 1)
                 TreeView1.SelectedNode = Nodo_Zona_Seleccionada()
                 TreeView1.Select()
             End If
@@ -340,6 +349,7 @@ Public Class Form_SeleccionarLocal
                     Zona_Con_Id(Seleccion.Id_Zona).Listado_Locales.Remove(Local_Con_Id(Seleccion.Id_Local))
                     Nodo_Local_Seleccionado.Remove()
                 End If
+                If TreeView1.SelectedNode Is Nothing Then TreeView1.SelectedNode = TreeView1.Nodes(TreeView1.Nodes.Count - 1)
                 TreeView1.SelectedNode = Nodo_Local_Seleccionado()
                 TreeView1.Select()
             End If

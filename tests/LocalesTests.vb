@@ -53,4 +53,81 @@ Public Class LocalesTests
         ProyectoTests.Proyecto_Nuevo()
     End Sub
 
+    ''' <summary>
+    ''' Runs a click that opens a message box and answers it with its first button (OK or Yes).
+    ''' </summary>
+    Private Shared Sub Responder_Si(ByVal Accion As Action)
+        Using Reloj As New Timer With {.Interval = 100}
+            AddHandler Reloj.Tick, Sub()
+                                       For Each Ventana As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                           Ventana.AcceptButton.PerformClick()
+                                       Next
+                                   End Sub
+            Reloj.Start()
+            Accion()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Cerrar_la_pantalla_del_proyecto_conserva_el_local_en_curso()
+        ProyectoTests.Proyecto_Nuevo()
+        Dim Ventana = ProgramaFixture.Principal
+        Dim Primero = Local_En_Curso
+        MiSeleccion.AddLocal_ToolStrip.PerformClick()
+        ImpulsionTests.Seleccionar_Impulsion(2)
+        ' Back to the first room, which has no supply, as the selector does.
+        Ventana.Ver_local_Button.PerformClick()
+        MiSeleccion.TreeView1.SelectedNode = MiSeleccion.Nodo_Local_Id(Primero.Id_Local)
+        Ventana.Ver_local_Button.PerformClick()
+
+        Ventana.VerProyectoToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        MiProyecto.Aceptar_Button.PerformClick()
+        Application.DoEvents()
+        Assert.Same(Primero, Local_En_Curso)
+        Assert.Equal(Primero.Id_Local, Proyecto.Seleccion.Id_Local)
+        Assert.Equal(Primero.Nombre_Local, Ventana.Label_Local.Text)
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
+    <Fact>
+    Public Sub Quitar_y_volver_a_poner_las_zonas_conserva_la_seleccion()
+        ProyectoTests.Proyecto_Nuevo()
+        Dim Selector = MiSeleccion
+        Dim Primero = Local_En_Curso
+        Selector.ConZonas_ToolStrip.PerformClick()
+        Selector.AddLocal_ToolStrip.PerformClick()
+        Selector.AddZona_ToolStrip.PerformClick()
+        Selector.AddLocal_ToolStrip.PerformClick()
+        Selector.AddLocal_ToolStrip.PerformClick()
+        Selector.TreeView1.SelectedNode = Selector.Nodo_Local_Id(Primero.Id_Local)
+
+        Responder_Si(Sub() Selector.SinZonas_ToolStrip.PerformClick())
+        Selector.ConZonas_ToolStrip.PerformClick()
+        Assert.Equal(4, Proyecto.Lista_Zonas.Single().Listado_Locales.Count)
+        Assert.Same(Primero, Local_En_Curso)
+        Assert.False(Proyecto.Seleccion.Zona_Seleccionada)
+        Assert.Equal(CStr(Primero.Id_Local), Selector.TreeView1.SelectedNode.Name)
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
+    <Fact>
+    Public Sub Eliminar_el_ultimo_nodo_selecciona_el_anterior()
+        ProyectoTests.Proyecto_Nuevo()
+        Dim Selector = MiSeleccion
+        Dim Primero = Local_En_Curso
+        Selector.AddLocal_ToolStrip.PerformClick()
+        Responder_Si(Sub() Selector.Borrar_ToolStrip.PerformClick())
+        Assert.Same(Primero, Proyecto.Lista_Zonas(0).Listado_Locales.Single())
+        Assert.Equal(CStr(Primero.Id_Local), Selector.TreeView1.SelectedNode.Name)
+
+        Selector.ConZonas_ToolStrip.PerformClick()
+        Selector.AddZona_ToolStrip.PerformClick()
+        Responder_Si(Sub() Selector.Borrar_ToolStrip.PerformClick())
+        Dim Zona = Proyecto.Lista_Zonas.Single()
+        Assert.Equal(Zona.Id_Zona, Proyecto.Seleccion.Id_Zona)
+        Assert.Same(Selector.Nodo_Zona_Id(Zona.Id_Zona), Selector.TreeView1.SelectedNode)
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
 End Class
