@@ -100,12 +100,12 @@ Public Class Form_DatoLocal
             End If
 
             ' Setting either sound check box fires its handler. That handler sets the other box to
-            ' the opposite state and calls Actualizar_Sonido.
-            PotenciaSonora_CheckBox.Checked = Not Local_En_Curso.Condicion_Presion_Sonora
+            ' the opposite state and calls Actualizar_Sonido, which stores both text boxes in the
+            ' room; so the boxes take this room's limits first.
             PotenciaSonoraMax_TextBox.Text = Local_En_Curso.Potencia_Sonora_Max
-
-            PresionSonora_CheckBox.Checked = Local_En_Curso.Condicion_Presion_Sonora
             Presion_Sonora_Max_TextBox.Text = Local_En_Curso.Presion_Sonora_Max
+            PotenciaSonora_CheckBox.Checked = Not Local_En_Curso.Condicion_Presion_Sonora
+            PresionSonora_CheckBox.Checked = Local_En_Curso.Condicion_Presion_Sonora
             'Zona Ocupada
             Altura_Maxima_Zona_Ocupada_TextBox.Text = .Altura_Maxima_Zona_Ocupada
             Altura_Minima_Zona_Ocupada_TextBox.Text = .Altura_Minima_Zona_Ocupada

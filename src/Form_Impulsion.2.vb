@@ -244,6 +244,8 @@ Partial Public Class Form_Impulsion
       i = Local_En_Curso.Parametros_Impulsion_Local.A_LineaY
       contador_col = Local_En_Curso.Parametros_Impulsion_Local.B_ColumnaX
       Call Actualizar_Geometria(Cambio)
+      ' The sound levels depend on the critical points, which the outlets just placed determine.
+      Call Calcular_Lw()
 
       Call Actualizar_Ajustes()
 

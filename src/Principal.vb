@@ -404,14 +404,14 @@ Public Class Principal
 
     ''' <summary>
     ''' Returns True when the caller may go on (Yes or No) and False on Cancel. Yes saves first,
-    ''' then closes the project stream.
+    ''' then closes the project stream; a Save As cancelled there counts as Cancel.
     ''' </summary>
     Private Function Pregunta_Guardar() As Boolean
         Select Case MsgBox(Aviso_Guardar(ValorIdioma), MsgBoxStyle.YesNoCancel)
             Case MsgBoxResult.Yes
                 Guardar()
-                Pregunta_Guardar = True
-                Stream_Proyecto.Close()
+                Pregunta_Guardar = Proyecto.Proyecto_Guardado
+                If Pregunta_Guardar Then Stream_Proyecto.Close()
             Case MsgBoxResult.Cancel
                 Pregunta_Guardar = False
             Case MsgBoxResult.No

@@ -73,4 +73,21 @@ Public Class DatosLocalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Cada_local_conserva_sus_limites_de_sonido_al_cambiar_de_local()
+        ProyectoTests.Proyecto_Nuevo()
+        Dim Primero = Local_En_Curso
+        MiSeleccion.AddLocal_ToolStrip.PerformClick()
+        Dim Segundo = Local_En_Curso
+        Escribir(MisDatosLocal.Presion_Sonora_Max_TextBox, "50")
+        MisDatosLocal.PotenciaSonora_CheckBox.Checked = True
+        Escribir(MisDatosLocal.PotenciaSonoraMax_TextBox, "45")
+
+        LocalesTests.Elegir_Local(Primero)
+        Assert.Equal({35.0!, 40.0!}, {Primero.Presion_Sonora_Max, Primero.Potencia_Sonora_Max})
+        Assert.Equal("35", MisDatosLocal.Presion_Sonora_Max_TextBox.Text)
+        Assert.Equal({50.0!, 45.0!}, {Segundo.Presion_Sonora_Max, Segundo.Potencia_Sonora_Max})
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
 End Class

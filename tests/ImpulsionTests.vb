@@ -47,4 +47,20 @@ Public Class ImpulsionTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub El_primer_Lp_de_un_difusor_sale_de_su_propia_posicion()
+        ProyectoTests.Proyecto_Nuevo()
+        Local_En_Curso.Q_Total = 300
+        Seleccionar_Impulsion(1)
+        MiImpulsion.Altura_NumericUpDown.Value = 1
+        Seleccionar_Impulsion(2)
+        Dim Lp As Single = Resultados_Impulsion.Lp_dBA_Total(0)
+        ' Another size and back computes it again from the outlets as now placed.
+        Dim Tamano As Integer = MiImpulsion.Longitud_Nominal_ComboBox.SelectedIndex
+        MiImpulsion.Longitud_Nominal_ComboBox.SelectedIndex = If(Tamano = 0, 1, 0)
+        MiImpulsion.Longitud_Nominal_ComboBox.SelectedIndex = Tamano
+        Assert.Equal(Resultados_Impulsion.Lp_dBA_Total(0), Lp)
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
 End Class

@@ -54,6 +54,20 @@ Public Class LocalesTests
     End Sub
 
     ''' <summary>
+    ''' Picks a room in the selector and validates it, as the user does with "Cambiar local", and
+    ''' waits until the panel has closed and drawing is on again.
+    ''' </summary>
+    Friend Shared Sub Elegir_Local(ByVal Local As Estructura_Local)
+        Dim Ventana = ProgramaFixture.Principal
+        Ventana.Ver_local_Button.PerformClick()
+        MiSeleccion.TreeView1.SelectedNode = MiSeleccion.Nodo_Local_Id(Local.Id_Local)
+        Ventana.Ver_local_Button.PerformClick()
+        Do While Ventana.Timer_Animacion.Enabled
+            Application.DoEvents()
+        Loop
+    End Sub
+
+    ''' <summary>
     ''' Runs a click that opens a message box and answers it with its first button (OK or Yes).
     ''' </summary>
     Private Shared Sub Responder_Si(ByVal Accion As Action)
@@ -75,10 +89,8 @@ Public Class LocalesTests
         Dim Primero = Local_En_Curso
         MiSeleccion.AddLocal_ToolStrip.PerformClick()
         ImpulsionTests.Seleccionar_Impulsion(2)
-        ' Back to the first room, which has no supply, as the selector does.
-        Ventana.Ver_local_Button.PerformClick()
-        MiSeleccion.TreeView1.SelectedNode = MiSeleccion.Nodo_Local_Id(Primero.Id_Local)
-        Ventana.Ver_local_Button.PerformClick()
+        ' Back to the first room, which has no supply.
+        Elegir_Local(Primero)
 
         Ventana.VerProyectoToolStripMenuItem.PerformClick()
         Application.DoEvents()
