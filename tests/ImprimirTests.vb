@@ -2,15 +2,16 @@
 Public Class ImprimirTests
 
     ''' <summary>
-    ''' Runs a click that opens a message box and closes each box as the user would with OK;
-    ''' returns how many boxes were answered.
+    ''' Runs a click that opens message boxes or dialogs and answers each in turn as the user
+    ''' would: with its first button (OK or Yes) where Aceptar holds True for it, else by closing
+    ''' it; returns how many were answered.
     ''' </summary>
-    Private Shared Function Responder_Mensajes(ByVal Accion As Action) As Integer
+    Friend Shared Function Responder_Mensajes(ByVal Accion As Action, ByVal ParamArray Aceptar() As Boolean) As Integer
         Dim Respondidos As Integer = 0
         Using Reloj As New Timer With {.Interval = 100}
             AddHandler Reloj.Tick, Sub()
                                        For Each Ventana As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                           Ventana.Close()
+                                           If Respondidos < Aceptar.Length AndAlso Aceptar(Respondidos) Then Ventana.AcceptButton.PerformClick() Else Ventana.Close()
                                            Respondidos += 1
                                        Next
                                    End Sub

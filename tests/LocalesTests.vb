@@ -67,21 +67,6 @@ Public Class LocalesTests
         Loop
     End Sub
 
-    ''' <summary>
-    ''' Runs a click that opens a message box and answers it with its first button (OK or Yes).
-    ''' </summary>
-    Private Shared Sub Responder_Si(ByVal Accion As Action)
-        Using Reloj As New Timer With {.Interval = 100}
-            AddHandler Reloj.Tick, Sub()
-                                       For Each Ventana As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                           Ventana.AcceptButton.PerformClick()
-                                       Next
-                                   End Sub
-            Reloj.Start()
-            Accion()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub Cerrar_la_pantalla_del_proyecto_conserva_el_local_en_curso()
         ProyectoTests.Proyecto_Nuevo()
@@ -114,7 +99,7 @@ Public Class LocalesTests
         Selector.AddLocal_ToolStrip.PerformClick()
         Selector.TreeView1.SelectedNode = Selector.Nodo_Local_Id(Primero.Id_Local)
 
-        Responder_Si(Sub() Selector.SinZonas_ToolStrip.PerformClick())
+        ImprimirTests.Responder_Mensajes(Sub() Selector.SinZonas_ToolStrip.PerformClick(), True)
         Selector.ConZonas_ToolStrip.PerformClick()
         Assert.Equal(4, Proyecto.Lista_Zonas.Single().Listado_Locales.Count)
         Assert.Same(Primero, Local_En_Curso)
@@ -129,13 +114,13 @@ Public Class LocalesTests
         Dim Selector = MiSeleccion
         Dim Primero = Local_En_Curso
         Selector.AddLocal_ToolStrip.PerformClick()
-        Responder_Si(Sub() Selector.Borrar_ToolStrip.PerformClick())
+        ImprimirTests.Responder_Mensajes(Sub() Selector.Borrar_ToolStrip.PerformClick(), True)
         Assert.Same(Primero, Proyecto.Lista_Zonas(0).Listado_Locales.Single())
         Assert.Equal(CStr(Primero.Id_Local), Selector.TreeView1.SelectedNode.Name)
 
         Selector.ConZonas_ToolStrip.PerformClick()
         Selector.AddZona_ToolStrip.PerformClick()
-        Responder_Si(Sub() Selector.Borrar_ToolStrip.PerformClick())
+        ImprimirTests.Responder_Mensajes(Sub() Selector.Borrar_ToolStrip.PerformClick(), True)
         Dim Zona = Proyecto.Lista_Zonas.Single()
         Assert.Equal(Zona.Id_Zona, Proyecto.Seleccion.Id_Zona)
         Assert.Same(Selector.Nodo_Zona_Id(Zona.Id_Zona), Selector.TreeView1.SelectedNode)

@@ -127,19 +127,8 @@ Public Class ProyectoTests
         Proyecto_Nuevo()
         Local_En_Curso.Nombre_Local = "Sala"
         Dim Actual = Proyecto
-        Dim Respuestas As Integer = 0
-        Using Reloj As New Timer With {.Interval = 100}
-            ' Yes to saving the changes, then Cancel in Save As.
-            AddHandler Reloj.Tick, Sub()
-                                       For Each Dialogo As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                           If Respuestas = 0 Then Dialogo.AcceptButton.PerformClick() Else Dialogo.Close()
-                                           Respuestas += 1
-                                       Next
-                                   End Sub
-            Reloj.Start()
-            ProgramaFixture.Principal.ToolStripButton2.PerformClick()
-        End Using
-        Assert.Equal(2, Respuestas)
+        ' Yes to saving the changes, then Cancel in Save As.
+        Assert.Equal(2, ImprimirTests.Responder_Mensajes(Sub() ProgramaFixture.Principal.ToolStripButton2.PerformClick(), True))
         Assert.Same(Actual, Proyecto)
         Assert.Equal("Sala", Local_En_Curso.Nombre_Local)
         Proyecto_Nuevo()
