@@ -31,7 +31,7 @@ Partial Public Class Form_Impulsion
             Longitud_Nominal_ComboBox.DataSource = DistribucionLongitudDef.ToList
             Ignorar_Cambios_L_H = False
 
-        ElseIf Plantilla_I.Longitud_Lista IsNot Nothing Then
+        ElseIf Plantilla_I.Longitud_Lista <> "" Then
 
             Dim cadena_longitud As Integer = Plantilla_I.Longitud_Lista.Length
 
@@ -449,7 +449,7 @@ Partial Public Class Form_Impulsion
                     ' heights, length index 2 and height index 1 read entry 7.
                     Ak_longitud = Longitud_Nominal_ComboBox.SelectedIndex
                     Ak_altura = Altura_Nominal_ComboBox.SelectedIndex
-                    indice = Altura_Nominal_ComboBox.Items.Count
+                    indice = Contar_Alturas_Plantilla()
                     Resultados_Impulsion.Ak = CSng(.Ak_Lista(Ak_longitud * indice + Ak_altura))
 
                 Case "Lista altura"
@@ -468,6 +468,14 @@ Partial Public Class Form_Impulsion
 
         End With
     End Sub
+
+    Private Function Contar_Alturas_Plantilla() As Integer
+        With Plantilla_Impulsion
+            If .Altura_Lista = "" And .Altura_Paso <> 0 Then Return CInt((.Altura_Max - .Altura_Min) / .Altura_Paso) + 1
+            If .Altura_Lista <> "" Then Return .Altura_Lista.Split("/"c).Length
+        End With
+        Return Altura_Nominal_ComboBox.Items.Count
+    End Function
 
     Private Sub Calcular_Vk()
         ' The factor 3600 turns the hourly flow into a per-second flow. QporDif 360 and Ak 0.02
@@ -501,7 +509,7 @@ Partial Public Class Form_Impulsion
         ElseIf Plantilla_Impulsion.Ak_Variables = "Lista longitud" Then
             Parametros_Impulsion.Index_Seleccionado = Longitud_Nominal_ComboBox.SelectedIndex
         Else
-            Parametros_Impulsion.Index_Seleccionado = Altura_Nominal_ComboBox.SelectedIndex + Longitud_Nominal_ComboBox.SelectedIndex * Altura_Nominal_ComboBox.Items.Count
+            Parametros_Impulsion.Index_Seleccionado = Altura_Nominal_ComboBox.SelectedIndex + Longitud_Nominal_ComboBox.SelectedIndex * Contar_Alturas_Plantilla()
         End If
 
     End Sub
