@@ -299,8 +299,8 @@ Partial Public Class Form_Impulsion
                 Lista_Numero_Columnas.Add(1)
                 Lista_Numero_Columnas.Add(2)
 
-                If Local_En_Curso.Profundidad_Local > 15 Then Lista_Numero_Columnas.Add(4)
-                If Local_En_Curso.Profundidad_Local > 20 Then Lista_Numero_Columnas.Add(6)
+                If Local_En_Curso.Profundidad_Local >= 10 Then Lista_Numero_Columnas.Add(4)
+                If Local_En_Curso.Profundidad_Local >= 15 Then Lista_Numero_Columnas.Add(6)
 
                 ' The index must match the position in the list built above: 1, 2, 4, 6. Any count
                 ' other than those is reported as an error.
@@ -341,12 +341,12 @@ Partial Public Class Form_Impulsion
         ' is used.
         If Plantilla_Impulsion.Tipo_Difusion = "Difusores lineales (techo)" Then
 
-            Dim Coseno_Orientacion As Integer = Math.Abs(Math.Cos(Parametros_Impulsion.Orientacion_General * Conv_Radian))
+            Dim Coseno_Orientacion As Double = Math.Abs(Math.Cos(Parametros_Impulsion.Orientacion_General * Conv_Radian))
             If Coseno_Orientacion < 0.1 Then Longitud_Ocupada = Resultados_Impulsion.Altura_Exterior_mm
 
         ElseIf Plantilla_Impulsion.Tipo_Difusion = "Difusores (techo)" Then
 
-            Dim Coseno_Orientacion_90 As Integer = Math.Abs(Math.Cos((Parametros_Impulsion.Orientacion_General + 90) * Conv_Radian))
+            Dim Coseno_Orientacion_90 As Double = Math.Abs(Math.Cos((Parametros_Impulsion.Orientacion_General + 90) * Conv_Radian))
             If Coseno_Orientacion_90 < 0.1 Then Longitud_Ocupada = Resultados_Impulsion.Altura_Exterior_mm
 
         ElseIf Plantilla_Impulsion.Instalacion_Pared Then
@@ -566,11 +566,13 @@ Partial Public Class Form_Impulsion
 
             Desactivar_AB_Columnas = True
 
-            ' Only the control values are clamped here; .A_ColumnaX and .B_ColumnaX keep the
-            ' computed values.
-            Acolumnas_NumericUpDown.Value = Limitar(.A_ColumnaX, Acolumnas_NumericUpDown.Maximum, Acolumnas_NumericUpDown.Minimum)
+            ' .A_ColumnaX and .B_ColumnaX are clamped to the control limits and the controls
+            ' show the stored values.
+            .A_ColumnaX = Limitar(.A_ColumnaX, Acolumnas_NumericUpDown.Maximum, Acolumnas_NumericUpDown.Minimum)
+            Acolumnas_NumericUpDown.Value = .A_ColumnaX
 
-            If Not .N_ColumnaX = 1 Then Bcolumnas_NumericUpDown.Value = Limitar(.B_ColumnaX, Bcolumnas_NumericUpDown.Maximum, Bcolumnas_NumericUpDown.Minimum)
+            If Not .N_ColumnaX = 1 Then .B_ColumnaX = Limitar(.B_ColumnaX, Bcolumnas_NumericUpDown.Maximum, Bcolumnas_NumericUpDown.Minimum)
+            If Not .N_ColumnaX = 1 Then Bcolumnas_NumericUpDown.Value = .B_ColumnaX
 
             Desactivar_AB_Columnas = False
 
