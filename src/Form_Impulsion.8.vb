@@ -25,28 +25,36 @@ Partial Public Class Form_Impulsion
                         FichaTecnica_ListView.Items.Insert(i_AI, .Ruta_Fichas_Producto(i_AI), ExtraeNombreAF(.Ruta_Fichas_Producto(i_AI)), i_AI)
                         ' Paths are relative to Ruta_Data, and the icon is read from the file at
                         ' that full path.
-                        ImListFT.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data & .Ruta_Fichas_Producto(i_AI).ToString).ToBitmap) 'y lo añadimos a la nueva imageList
+                        ImListFT.Images.Add(IconoFicha(Ruta_Data & .Ruta_Fichas_Producto(i_AI).ToString)) 'y lo añadimos a la nueva imageList
                     Next                                      'Pasamos a la siguiente ficha y lo hacemos de nuevo.
                 Case "Daldera"
                     '' Para cada una de las fichas tecnicas del Documento
                     For i_CX = 0 To .Ruta_Fichas_Producto_Daldera.Count - 1                 'Buscamos todas las fichas pertenecientes a la plantilla de impulsion y a las compuertas, filtros y plenums posibles.
                         FichaTecnica_ListView.Items.Insert(i_CX, .Ruta_Fichas_Producto_Daldera(i_CX), ExtraeNombreDaldera(.Ruta_Fichas_Producto_Daldera(i_CX)), i_CX)
-                        ImListFT.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data & .Ruta_Fichas_Producto_Daldera(i_CX).ToString).ToBitmap)  'y lo añadimos a la nueva imageList
+                        ImListFT.Images.Add(IconoFicha(Ruta_Data & .Ruta_Fichas_Producto_Daldera(i_CX).ToString))  'y lo añadimos a la nueva imageList
                     Next                                      'Pasamos a la siguiente ficha y lo hacemos de nuevo.
                 Case "CaltaLio"
                     '' Para cada una de las fichas tecnicas del Documento
                     For i_FG = 0 To .Ruta_Fichas_Producto_FG.Count - 1                 'Buscamos todas las fichas pertenecientes a la plantilla de impulsion y a las compuertas, filtros y plenums posibles.
                         ' CaltaLio sheets are named with ExtraeNombreAF, the same as Airflow.
                         FichaTecnica_ListView.Items.Insert(i_FG, .Ruta_Fichas_Producto_FG(i_FG), ExtraeNombreAF(.Ruta_Fichas_Producto_FG(i_FG)), i_FG)
-                        ImListFT.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data & .Ruta_Fichas_Producto_FG(i_FG).ToString).ToBitmap)  'y lo añadimos a la nueva imageList
+                        ImListFT.Images.Add(IconoFicha(Ruta_Data & .Ruta_Fichas_Producto_FG(i_FG).ToString))  'y lo añadimos a la nueva imageList
                     Next                                      'Pasamos a la siguiente ficha y lo hacemos de nuevo.
                 Case Else
 
             End Select
         End With
+        Dim ImListAnterior As ImageList = FichaTecnica_ListView.SmallImageList
         FichaTecnica_ListView.SmallImageList = ImListFT
+        If Not ImListAnterior Is Nothing Then ImListAnterior.Dispose()
 
     End Sub
+
+    Private Function IconoFicha(ByVal ruta As String) As System.Drawing.Bitmap
+        Using ico As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(ruta)
+            Return ico.ToBitmap
+        End Using
+    End Function
 
     ''' <summary>
     ''' Label_BIM is shown only when Ruta_Revit is not Nothing, even when it holds no paths.
@@ -211,6 +219,7 @@ Partial Public Class Form_Impulsion
     Private Sub Filtro_ComboBox_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Filtro_ComboBox.DropDownClosed
         ''Esta funcion guarda el valor del filtro en la estructura "parametros_imp".
         Parametros_Impulsion.Filtro_Seleccionado = Plantilla_Impulsion.Lista_Filtro(Filtro_ComboBox.SelectedIndex)
+        filtro_ComboBox_RegistrarValor()
         Calcular_dP()
         Calcular_Lw()
         Actualizar_Resultados(False)
@@ -247,9 +256,10 @@ Partial Public Class Form_Impulsion
         TaD_Producto_OV_filtro.TableName = "Filtro"
         TaD_Producto_OV_accDifusor.TableName = "Acc"
 
-        ' Every query in this handler runs on this one connection, which is closed only after the
-        ' accessory query.
+        ' Every query in this handler runs on this one connection, which is closed after the
+        ' accessory query or when any query fails.
         dBConnection.Open()
+        Try
         ' The columns depend on brand and PreciosSIG. For example, Daldera with PreciosSIG
         ' selects "COD_CLIENTE, DESC1_CLIENTE, DESC2_CLIENTE, PRECIO_UNIT". Without PreciosSIG no
         ' price column is selected.
@@ -345,10 +355,10 @@ Partial Public Class Form_Impulsion
 
         If Plantilla_Impulsion.Lista_Acc.Count >= 1 Then
             For i = 1 To Plantilla_Impulsion.Lista_Acc.Count - 1
-                ' From index 1 on, an accessory is added by Id_Acc only when its CompatiblePlenum
+                ' From index 1 on, an accessory is added by Id_Tarifa only when its CompatiblePlenum
                 ' differs from sel_Plen. With a plenum chosen (sel_Plen True), only accessories
                 ' with CompatiblePlenum False are added.
-                If Not sel_Plen = Plantilla_Impulsion.Lista_Acc(i).CompatiblePlenum Then consulta_SQL_Producto += " OR COD_EFLOW_ACCMONTAJE=" & CStr(Plantilla_Impulsion.Lista_Acc(i).Id_Acc)
+                If Not sel_Plen = Plantilla_Impulsion.Lista_Acc(i).CompatiblePlenum Then consulta_SQL_Producto += " OR COD_EFLOW_ACCMONTAJE=" & CStr(Plantilla_Impulsion.Lista_Acc(i).Id_Tarifa)
             Next
         End If
 
@@ -357,7 +367,9 @@ Partial Public Class Form_Impulsion
         DaD_Producto_OV = New OleDbDataAdapter(consulta_SQL_Producto, dBConnection)
         DaD_Producto_OV.Fill(TaD_Producto_OV_accDifusor)
 
-        dBConnection.Close()
+        Finally
+            dBConnection.Close()
+        End Try
 
         RenombrarColumnas(TaD_Producto_OV)
         RenombrarColumnas(TaD_Producto_OV_compuerta)
