@@ -231,7 +231,7 @@ Public Class Form_Local
         '------------------------------------------------------                                                        'OK [02-07-2015]
         If Temperatura_RadioButton.Checked = True Then Call CambiarCurvas()                                             'OK [02-07-2015]
     End Sub                                                                                                             'OK [02-07-2015]
-    Private Sub Induccion_RadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Induccion_RadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Induccion_RadioButton.CheckedChanged
         '-------------------------------------------------                                                        'OK [02-07-2015]
         If Induccion_RadioButton.Checked = True Then Call CambiarCurvas()                                               'OK [02-07-2015]
     End Sub                                                                                                             'OK [02-07-2015]
@@ -259,6 +259,7 @@ Public Class Form_Local
                     ' The stored temperature takes the sign of Delta_T, so it falls into the range
                     ' picked below. A Delta_T of zero selects the negative range.
                     Dim Signo As Integer = Math.Sign(.Delta_T)
+                    If Signo = 0 Then Signo = -1
                     If Signo <> Math.Sign(.IsoTemperatura) Then
                         .IsoTemperatura = -.IsoTemperatura
                     End If
