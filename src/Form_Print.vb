@@ -267,13 +267,14 @@ Public Class Form_Print
         Dim Borrado As String = "DELETE * FROM Tabla_Resultados"
         Dim DbBorrado_Command As OleDb.OleDbCommand
         DbBorrado_Command = New OleDb.OleDbCommand(Borrado, dBConnection)
+        Dim Impulsion As Imprimir_All
         dBConnection.Open()
+        Try
         DbBorrado_Command.ExecuteNonQuery()
 
         Dim DbCommand As OleDb.OleDbCommand
         Dim Local As Estructura_Local
         Dim Numero_Local As Integer = 0
-        Dim Impulsion As Imprimir_All
 
 
         For Each fila As DataGridViewRow In DataGridView1.Rows
@@ -330,7 +331,9 @@ Public Class Form_Print
 
         Next
 
+        Finally
         dBConnection.Close()
+        End Try
 
         Impulsion = New Imprimir_All
         Impulsion.Visible = True
