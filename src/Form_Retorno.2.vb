@@ -133,9 +133,10 @@ Partial Public Class Form_Retorno
 
                 If Plantilla_Retorno.Tipo_Difusion_Retorno = "Rejillas" Then
                     Altura_NumericUpDown.Enabled = True
-                    ' A height of 0 means unset and takes the room height. Products that are not
-                    ' grilles are always forced to the room height.
-                    If Parametros_Retorno.Altura_Retorno = 0 Then
+                    ' A height of 0 means unset and takes the room height, as does a height above
+                    ' the room height. Products that are not grilles are always forced to the room
+                    ' height.
+                    If Parametros_Retorno.Altura_Retorno = 0 OrElse Parametros_Retorno.Altura_Retorno > .Altura_Local Then
                         Parametros_Retorno.Altura_Retorno = .Altura_Local
                     End If
                 Else
