@@ -26,10 +26,12 @@ Partial Public Class Form_Retorno
         Dtfiltro.TableName = "Filtro"
         DtAcc.TableName = "Acc"
 
-        ' One connection serves every lookup below and is closed only after the accessory query.
+        ' One connection serves every lookup below and is closed after the accessory query or when
+        ' a lookup fails.
         ' The selected columns depend on My.Settings.Marca, and a price column is added only when
         ' PreciosSIG is set.
         dBConnection.Open()
+        Try
 
         'Definimos la redacción llave
         CadenaSQLBase = "SELECT " & IIf(My.Settings.Marca = "Daldera", "COD_CLIENTE, DESC1_CLIENTE, DESC2_CLIENTE", "COD_COMP_AF, COD_AF, REF_AF") & IIf(My.Settings.PreciosSIG, IIf(My.Settings.Marca = "Daldera", ", PRECIO_UNIT", ", PRECIO_UNIT_FG"), "")
@@ -154,20 +156,23 @@ Partial Public Class Form_Retorno
         ' whatever its plenum compatibility. The parenthesis opened here is closed below, so that
         ' the OR list stays inside the size filters.
         CadenaSQL = CadenaSQLBase & ", CANT_ACC FROM Tarifa_OV " & _
-            "WHERE (L=" & Parametros_Retorno.Longitud_Nominal_Retorno & " OR L=0) AND (H=" & Parametros_Retorno.Altura_Nominal_Retorno & " OR H=0) AND (COD_EFLOW_ACCMONTAJE=" & Plantilla_Retorno.Lista_Acc(0).Id_Tarifa
+            "WHERE (L=" & Parametros_Retorno.Longitud_Nominal_Retorno & " OR L=0) AND (H=" & Parametros_Retorno.Altura_Nominal_Retorno & " OR H=0) AND (COD_EFLOW_ACCMONTAJE="
         If Plantilla_Retorno.Lista_Acc.Count >= 1 Then
+            CadenaSQL &= Plantilla_Retorno.Lista_Acc(0).Id_Tarifa
             For i = 1 To Plantilla_Retorno.Lista_Acc.Count - 1
                 ' From the second accessory on, an entry is added only when its CompatiblePlenum
                 ' differs from whether a plenum is selected.
-                If Existe <> Plantilla_Retorno.Lista_Acc(i).CompatiblePlenum Then CadenaSQL &= " OR COD_EFLOW_ACCMONTAJE=" & Plantilla_Retorno.Lista_Acc(i).Id_Acc
+                If Existe <> Plantilla_Retorno.Lista_Acc(i).CompatiblePlenum Then CadenaSQL &= " OR COD_EFLOW_ACCMONTAJE=" & Plantilla_Retorno.Lista_Acc(i).Id_Tarifa
             Next
+            CadenaSQL &= ")"
+            DesAdap = New OleDbDataAdapter(CadenaSQL, dBConnection)
+            DesAdap.Fill(DtAcc)
         End If
-        CadenaSQL &= ")"
-        DesAdap = New OleDbDataAdapter(CadenaSQL, dBConnection)
-        DesAdap.Fill(DtAcc)
 
+        Finally
         'Cerramos la conexión
         dBConnection.Close()
+        End Try
 
         'Renombramos las columnas de las DataTable al estándar esperado
         MiImpulsion.RenombrarColumnas(DtDifusores)
