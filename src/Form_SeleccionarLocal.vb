@@ -316,7 +316,8 @@ Public Class Form_SeleccionarLocal
         ConfirmacionES(3) = "Bevestig dat u wilt verwijderen: "
 
         If Seleccion.Zona_Seleccionada = True Then
-            If Proyecto.Lista_Zonas.Count > 1 Then
+            Dim Locales_Zona As Integer = Zona_Con_Id(Seleccion.Id_Zona).Listado_Locales.Count
+            If Proyecto.Lista_Zonas.Count > 1 And (Locales_Zona = 0 Or Locales_Zona < Proyecto.Lista_Zonas.Sum(Function(Zn) Zn.Listado_Locales.Count)) Then
                 If Mensaje_Aviso = True Then
                     If MsgBox(ConfirmacionES(ValorIdioma) & Zona_Con_Id(Seleccion.Id_Zona).Nombre_Zona, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Proyecto.Lista_Zonas.Remove(Zona_Con_Id(Seleccion.Id_Zona))
@@ -366,8 +367,8 @@ Public Class Form_SeleccionarLocal
     End Sub
     Private Sub Copiar()
         Dim Seleccion As Estructura_Seleccion = Proyecto.Seleccion
-        ' Both holders are cleared first, so at most one is set. Paste decides by whether
-        ' Portapapeles_Local is Nothing.
+        ' Both holders are cleared first, so at most one is set. Paste decides by which one is
+        ' set, and does nothing when neither is.
         Portapapeles_Zonas = Nothing
         Portapapeles_Local = Nothing
         If Seleccion.Zona_Seleccionada = True Then
@@ -382,9 +383,9 @@ Public Class Form_SeleccionarLocal
     End Sub
     Private Sub Pegar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pegar_ContextMenu.Click, Pegar_ToolStrip.Click
         Dim Seleccion As Estructura_Seleccion = Proyecto.Seleccion
-        If Portapapeles_Local Is Nothing Then
+        If Portapapeles_Zonas IsNot Nothing Then
             Anadir_Zona(True)
-        Else
+        ElseIf Portapapeles_Local IsNot Nothing Then
             Anadir_Local(True)
         End If
         Seleccion = Nothing
@@ -440,6 +441,7 @@ Public Class Form_SeleccionarLocal
                     Else
                         Zona_Con_Id(.Id_Zona).Nombre_Zona = Memoria_Texto
                     End If
+                    Nodo_Zona_Id(.Id_Zona).Text = Zona_Con_Id(.Id_Zona).Nombre_Zona
                 Else
                     Dim Nombre_Renombrar As String = Nodo_Local_Id(.Id_Local).Text
                     If Nombre_Renombrar <> "" Then
@@ -447,6 +449,7 @@ Public Class Form_SeleccionarLocal
                     Else
                         Local_Con_Id(.Id_Local).Nombre_Local = Memoria_Texto
                     End If
+                    Nodo_Local_Id(.Id_Local).Text = Local_Con_Id(.Id_Local).Nombre_Local
                 End If
             End With
             TimerRename.Enabled = False
