@@ -359,6 +359,11 @@ Public Class Form_SeleccionarProductoOV
         Return Nothing
     End Function
     '-------------------------------------------------------------------------------------------------------------------------------
+    Private Function Rango(Tipo As String) As Integer
+        If Tipo = "Difusor" Then Return 0
+        Return Tablas.FindIndex(Function(T) T.TableName = Tipo)
+    End Function
+    '-------------------------------------------------------------------------------------------------------------------------------
     Private Sub DataGridView_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick, DataGridView2.CellClick, DataGridView1.CellClick, Difusor_DataGridView.CellClick
         '-------------------------------------------------------------------------------------------------------------------------------
         Dim Tipo As String = ""
@@ -428,19 +433,17 @@ Public Class Form_SeleccionarProductoOV
     '-------------------------------------------------------------------------------------------------------------------------------
     Private Sub Aceptar_Button_Click(sender As Object, e As EventArgs) Handles Aceptar_Button.Click
         Dim Lista_Articulos_Ordenada As New List(Of Estructura_Articulo_Daldera)
-        For Each Art In Lista_Articulos_Daldera
+        For Each Art In Lista_Articulos_Daldera.OrderBy(Function(A) Rango(A.Tipo))
             Select Case Art.Tipo
                 ' The diffuser always ends up first, and that matters because Load reads the
                 ' quantity back from ListaArticulos.First.
-                Case "Difusor" : Lista_Articulos_Ordenada.Insert(0, Art)
+                Case "Difusor" : Lista_Articulos_Ordenada.Add(Art)
                 ' Each article is slotted by the position of its table, so the stored order is
-                ' diffuser, then tables 1, 2 and 3, whatever order the clicks left it in. Math.Min
-                ' keeps the index valid while the list is still short. For input Acc (table 3),
-                ' Difusor, Compuerta (table 1): Acc goes at 0, giving [Acc]; Difusor at 0, giving
-                ' [Dif, Acc]; Compuerta at Min(2,1)=1, giving [Dif, Comp, Acc].
-                Case Tablas(1).TableName : Lista_Articulos_Ordenada.Insert(Math.Min(Lista_Articulos_Ordenada.Count, 1), Art)
-                Case Tablas(2).TableName : Lista_Articulos_Ordenada.Insert(Math.Min(Lista_Articulos_Ordenada.Count, 2), Art)
-                Case Tablas(3).TableName : Lista_Articulos_Ordenada.Insert(Math.Min(Lista_Articulos_Ordenada.Count, 3), Art)
+                ' diffuser, then tables 1, 2 and 3, whatever order the clicks left it in. The
+                ' articles are read in that order and appended one after another.
+                Case Tablas(1).TableName : Lista_Articulos_Ordenada.Add(Art)
+                Case Tablas(2).TableName : Lista_Articulos_Ordenada.Add(Art)
+                Case Tablas(3).TableName : Lista_Articulos_Ordenada.Add(Art)
 
             End Select
         Next
