@@ -85,6 +85,16 @@ Partial Module Module1
     ''' background brush takes it.
     ''' </summary>
     Private Sub Inicializar_variables()
+        Liberar(LapizBorde)
+        Liberar(LapizVentana)
+        Liberar(Lapiz_Zona_Ocupada)
+        Liberar(Lapiz_Ejes)
+        Liberar(Lapiz_Difusor)
+        Liberar(Lapiz_Vena)
+        Liberar(Lapiz_A)
+        Liberar(TipoLetra)
+        Liberar(Lapiz_Coordenadas)
+        Liberar(Brocha_Fondo)
         Ancho_Paredes = Local_En_Curso.Profundidad_Local / 250
         LapizBorde = New Pen(Color.DimGray, Ancho_Paredes)
         LapizVentana = New Pen(Color.DarkBlue, Ancho_Paredes)
@@ -104,6 +114,10 @@ Partial Module Module1
 
 
 
+    Private Sub Liberar(ByVal Objeto As IDisposable)
+        If Objeto IsNot Nothing Then Objeto.Dispose()
+    End Sub
+
     Private Sub Determinar_Zona_Ocupada()
 
 
@@ -122,6 +136,8 @@ Partial Module Module1
     End Sub
 
     Private Sub Preparacion_Dibujo()
+        Liberar(dibujo_Y)
+        Liberar(dibujo_Z)
         dibujo_Y = MiLocal.Pb_Vena_Y.CreateGraphics
         dibujo_Z = MiLocal.PB_Vena_Z.CreateGraphics
         Dim Alto_Y, Ancho_Y As Single
@@ -574,6 +590,7 @@ Partial Module Module1
 
     End Sub
     Private Sub Preparacion_Dibujo_Ampliado_Planta()
+        Liberar(dibujo_Y)
         dibujo_Y = MiAmpliado.Agrandado_PictureBox.CreateGraphics
 
         Dim Alto_Y, Ancho_Y As Single
@@ -641,6 +658,7 @@ Partial Module Module1
 
     End Sub
     Private Sub Inicializar_Escala_Ampliado_Seccion()
+        Liberar(dibujo_Z)
         dibujo_Z = MiAmpliado.Agrandado_PictureBox.CreateGraphics
         ' Longitud is the depth when rows are shown and the width otherwise. The scale fits
         ' Longitud horizontally and 1.15 × height vertically.
