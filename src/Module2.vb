@@ -120,7 +120,7 @@ Module Module2
             ' Escala is the smallest of three fits: plan depth, plan width and section height.
             ' Width and height get an extra 15% margin, and Factor leaves 30% free. Example: a 400
             ' px bitmap and a depth of 5000 give 400 / 5000 * 0.7 = 0.056 px per unit.
-            Escala = CSng(System.Math.Min(Bitmap_Y.Width / Local.Profundidad_Local * Factor, System.Math.Min(Bitmap_Y.Height / (Local_En_Curso.Anchura_Local * 1.15) * Factor, Bitmap_Z.Height / (Local.Altura_Local * 1.15) * Factor)))
+            Escala = CSng(System.Math.Min(Bitmap_Y.Width / Local.Profundidad_Local * Factor, System.Math.Min(Bitmap_Y.Height / (Local.Anchura_Local * 1.15) * Factor, Bitmap_Z.Height / (Local.Altura_Local * 1.15) * Factor)))
         Catch ex As Exception
             ' Any failure above falls back to fixed pixel sizes of 312, 303 and 279. Dividing by a
             ' zero dimension gives Infinity instead of raising an error, so it does not reach this
@@ -139,6 +139,16 @@ Module Module2
         ' as the depth grows, they keep a similar width on screen. Example: a depth of 5000 gives
         ' walls 20 units wide.
         Ancho_Paredes = Local.Profundidad_Local / 250
+        If LapizBorde IsNot Nothing Then LapizBorde.Dispose()
+        If LapizVentana IsNot Nothing Then LapizVentana.Dispose()
+        If Lapiz_Zona_Ocupada IsNot Nothing Then Lapiz_Zona_Ocupada.Dispose()
+        If Lapiz_Ejes IsNot Nothing Then Lapiz_Ejes.Dispose()
+        If Lapiz_Difusor IsNot Nothing Then Lapiz_Difusor.Dispose()
+        If Lapiz_Vena IsNot Nothing Then Lapiz_Vena.Dispose()
+        If Lapiz_A IsNot Nothing Then Lapiz_A.Dispose()
+        If TipoLetra IsNot Nothing Then TipoLetra.Dispose()
+        If Lapiz_Coordenadas IsNot Nothing Then Lapiz_Coordenadas.Dispose()
+        If Brocha_Fondo IsNot Nothing Then Brocha_Fondo.Dispose()
         LapizBorde = New Pen(Color.DimGray, Ancho_Paredes)
         LapizVentana = New Pen(Color.DarkBlue, Ancho_Paredes)
         Lapiz_Zona_Ocupada = New Pen(Color.DarkGray, Local.Profundidad_Local / 500)
@@ -159,7 +169,7 @@ Module Module2
         For i = 1 To 4
             ' Walls 1 to 4 marked in Pared use the window pen and the window clearance for the
             ' occupied zone. The others use the wall pen and the wall clearance.
-            If Local_En_Curso.Pared(i) Then
+            If Local.Pared(i) Then
                 Lapiz_Pared(i) = LapizVentana
                 D(i) = Local.Distancia_Ventana_Zona_Ocupada
             Else
@@ -172,6 +182,8 @@ Module Module2
     Private Sub Preparacion_Dibujo(ByVal Local As Estructura_Local)
         Dim Anchura, Altura As Single
 
+        If dibujo_Y IsNot Nothing Then dibujo_Y.Dispose()
+        If dibujo_Z IsNot Nothing Then dibujo_Z.Dispose()
         dibujo_Y = Graphics.FromImage(Bitmap_Y)
         dibujo_Z = Graphics.FromImage(Bitmap_Z)
         ' PREPARACION DIBUJO EN PLANTA
@@ -207,7 +219,7 @@ Module Module2
         For x_columna = 1 To Local.Parametros_Impulsion_Local.N_ColumnaX
             For y_linea = 1 To Local.Parametros_Impulsion_Local.N_LineaY
                 Difusor = DifusorColFil(x_columna, y_linea)
-                If Local.Plantilla_Impulsion_Local.Tipo_Difusion = "Toberas de largo alcance (pared)" Or Plantilla_Impulsion.Tipo_Difusion = "Rejillas (pared)" Or Local.Plantilla_Impulsion_Local.Tipo_Difusion = "Rejillas (consola)" Then
+                If Local.Plantilla_Impulsion_Local.Tipo_Difusion = "Toberas de largo alcance (pared)" Or Local.Plantilla_Impulsion_Local.Tipo_Difusion = "Rejillas (pared)" Or Local.Plantilla_Impulsion_Local.Tipo_Difusion = "Rejillas (consola)" Then
                     ' In the rows view, wall outlets are drawn as a line along Y. Otherwise they
                     ' are drawn along X.
                     If Local.VisualizarFilas Then
