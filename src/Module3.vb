@@ -38,7 +38,7 @@ Partial Module Module3
     Private Longitud, Longitud_Texto As Single
     Private Paso, I_Paso As Integer
     Private Cte As Single
-    Private Escala_circulo As Integer
+    Private Escala_circulo As Integer = 1
     Private Contador_Columnas, Contador_Filas, Numero_Direcciones As Integer
     Private Primera_Columna, Primera_Fila As Integer
     Private Distancia As Single
@@ -141,7 +141,7 @@ Partial Module Module3
 
     Private Sub Dibujar_Velocidad_Max_Planta()
 
-        ' Escala_circulo is set only here, and the section markers use whatever value it holds.
+        ' Escala_circulo starts at 1 and is also set here, and the section markers use whatever value it holds.
         Escala_circulo = 1
 
 
@@ -418,6 +418,7 @@ Partial Module Module3
     End Sub
     Private Sub Preparacion_Dibujo_Report_Planta()
         'Transformar el plano para tener el area de dibujo hacia arriba
+        If dibujo_Y IsNot Nothing Then dibujo_Y.Dispose()
         dibujo_Y = Graphics.FromImage(PbY)
 
         Dim Imagen_Ancho As Single = PbY.Width / Escala
@@ -525,6 +526,7 @@ Partial Module Module3
     Private Sub Inicializar_Escala_Report_Seccion()
         ' The section's Graphics is created here, unlike the plan's, so
         ' Preparacion_Dibujo_Report_Seccion must run after this method.
+        If dibujo_Z IsNot Nothing Then dibujo_Z.Dispose()
         dibujo_Z = Graphics.FromImage(PbZ)
         'Longitud
         Longitud = Local_En_Curso.Profundidad_Local
