@@ -789,7 +789,7 @@ Module Module_Calculo
                                             If Vena_Loc.Vz > 0 Then
                                                 Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             Else
-                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
+                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             End If
 
                                         Case Is = "Plana"
@@ -807,7 +807,7 @@ Module Module_Calculo
                                             If Vena_Loc.Vz > 0 Then
                                                 Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             Else
-                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
+                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             End If
                                     End Select
 
@@ -821,7 +821,7 @@ Module Module_Calculo
                             Else
                                 'Impactada, velocidad cte.
                                 'Ecuación 29
-                                Vena_Loc.V(siguenteit_local) = Vena_Loc.Velocidad_En_Choque_Vena * Plantilla_Impulsion.Factor_Choque_Venas / (Vena_Loc.Recorrido - Vena_Loc.Distancia_Choque_Vena)
+                                Vena_Loc.V(siguenteit_local) = Vena_Loc.Velocidad_En_Choque_Vena * Plantilla_Impulsion.Factor_Choque_Venas / (Vena_Loc.Recorrido - Vena_Loc.Recorrido_En_Choque_Vena)
                                 'Ecuación 32
                                 Vena_Loc.V(siguenteit_local) = Math.Min(Vena_Loc.V(siguenteit_local), Vena_Loc.Velocidad_En_Choque_Vena)
                             End If
@@ -998,7 +998,7 @@ Module Module_Calculo
                                 If Vena_Loc.Recorrido > Vena_Loc.Xa Then
                                     Vena_Loc.Vena_Adherente = False
                                     Vena_Loc.Angulo_Abertura_Vertical = 12 * Conv_Radian
-                                    Vena_Loc.Z(siguenteit_local) = Vena_Loc.Z(siguenteit_local - 1) + Vena_Loc.Vz * Vena_Loc.Recorrido + 0.065 * Vena_Loc.Ar0 * (Vena_Loc.Recorrido ^ 3 - (Vena_Loc.Recorrido - Distancia_iteraccion * Vena_Loc.V(siguenteit_local - 1)) ^ 3) / (Vena_Loc.D0 ^ 2)
+                                    Vena_Loc.Z(siguenteit_local) = Vena_Loc.Z(siguenteit_local - 1) + Vena_Loc.Vz * Vena_Loc.V(siguenteit_local - 1) * Distancia_iteraccion + 0.065 * Vena_Loc.Ar0 * (Vena_Loc.Recorrido ^ 3 - (Vena_Loc.Recorrido - Distancia_iteraccion * Vena_Loc.V(siguenteit_local - 1)) ^ 3) / (Vena_Loc.D0 ^ 2)
                                 End If
                             End If
 
@@ -1310,9 +1310,9 @@ Module Module_Calculo
 
                                 End Select
 
-                                ' Height is set to half of Altura_Maxima_Zona_Ocupada minus
-                                ' Altura_Minima_Zona_Ocupada.
-                                Vena_Loc.Zmax = (Local_En_Curso.Altura_Maxima_Zona_Ocupada - Local_En_Curso.Altura_Minima_Zona_Ocupada) / 2
+                                ' Height is set midway between Altura_Minima_Zona_Ocupada and
+                                ' Altura_Maxima_Zona_Ocupada.
+                                Vena_Loc.Zmax = (Local_En_Curso.Altura_Maxima_Zona_Ocupada + Local_En_Curso.Altura_Minima_Zona_Ocupada) / 2
 
                             End If
 
@@ -1676,11 +1676,11 @@ Module Module_Calculo
     End Function
     ''' <summary>
     ''' Returns the part after the last "\": "C:\fotos\AB12.bmp" gives "AB12.bmp". An empty
-    ''' NombreLargo makes the first index -1 and throws.
+    ''' NombreLargo gives an empty result.
     ''' </summary>
     Public Function ExtraeNombreAF(ByVal NombreLargo As String) As String
         Dim indice As Integer : indice = 0 : Dim NombreCorto As String : NombreCorto = ""
-        Do Until NombreLargo(NombreLargo.Length - indice - 1) = "\" Or indice >= NombreLargo.Length - 1
+        Do Until indice >= NombreLargo.Length OrElse NombreLargo(NombreLargo.Length - indice - 1) = "\"
             NombreCorto += NombreLargo(NombreLargo.Length - indice - 1)
             indice += 1
         Loop
