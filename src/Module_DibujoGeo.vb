@@ -11,7 +11,9 @@ Partial Module Module_DibujoGeo
         Call Dibujo_Geo(Parpadeando, Bit_BackG, Dibujar_Cotas, Dibujar_DimensionesExt, Para_Imprimir)
 
         'Establecer el dibujo del Bitmap como imagen del fondo del PictureBox
+        Dim Imagen_Anterior As Image = PictureBox_Seleccionado.BackgroundImage
         PictureBox_Seleccionado.BackgroundImage = Bit_BackG
+        If Imagen_Anterior IsNot Nothing Then Imagen_Anterior.Dispose()
 
     End Sub
 
