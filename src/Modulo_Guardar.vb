@@ -64,7 +64,7 @@ Module Modulo_Guardar
         If Proyecto.Proyecto_Guardado = True Then
             PathFinal = Ruta_Proyecto() & "_Temp"
         Else
-            PathFinal = Application.StartupPath & "_Temp"
+            PathFinal = IO.Path.Combine(Application.StartupPath, "_Temp")
         End If
         Final = IO.File.Create(PathFinal)
         Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
@@ -72,7 +72,7 @@ Module Modulo_Guardar
         Final.Close()
 
         Final = IO.File.OpenRead(PathFinal)
-        Dim xReader As New IO.StreamReader(Final)
+        Dim xReader As New IO.StreamReader(Final, Encoding.GetEncoding("iso-8859-1"))
         Dim str As String
         str = xReader.ReadToEnd
         xReader.Close()
@@ -92,7 +92,7 @@ Module Modulo_Guardar
             Stream_Proyecto.Close()
         End If
 
-        Stream_Proyecto = New IO.FileStream(Ruta_Proyecto(), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.None)
+        Stream_Proyecto = New IO.FileStream(Ruta_Proyecto(), IO.FileMode.Create, IO.FileAccess.ReadWrite, IO.FileShare.None)
         Proyecto.Proyecto_Guardado = True
         bf.Serialize(Stream_Proyecto, Proyecto)
         Guardar_Proyecto_Texto()
@@ -189,6 +189,8 @@ Module Modulo_Guardar
 
                 Else
                     Zona_Activa = Zona_Activa + 1
+                    ' A project with no room left gets a new room in its first zone.
+                    If Zona_Activa >= Proyecto.Lista_Zonas.Count Then Zona_Activa = 0 : Proyecto.Lista_Zonas(0).Listado_Locales.Add(New Estructura_Local)
                     Zona_Seleccionada = Proyecto.Lista_Zonas.Item(Zona_Activa)
 
                 End If
@@ -226,7 +228,7 @@ Module Modulo_Guardar
         Final.Close()
 
         Final = IO.File.OpenRead(PathFinal)
-        Dim xReader As New IO.StreamReader(Final)
+        Dim xReader As New IO.StreamReader(Final, Encoding.GetEncoding("iso-8859-1"))
         My.Settings.Sr_Proyecto_Guardado = xReader.ReadToEnd
         xReader.Close()
         IO.File.Delete(PathFinal)
@@ -246,6 +248,7 @@ Module Modulo_Guardar
 
 
         fsInput.Read(bytearrayinput, 0, bytearrayinput.Length)
+        fsInput.Close()
 
 
         cryptostream.Write(bytearrayinput, 0, bytearrayinput.Length)
@@ -275,11 +278,18 @@ Module Modulo_Guardar
         'DES decryption transform on incoming bytes.
         Dim cryptostreamDecr As New CryptoStream(fsread, desdecrypt, CryptoStreamMode.Read)
         'Write the contents of the decrypted file.
-        Dim fsDecrypted As New StreamWriter(sOutputFilename)
+        Dim fsDecrypted As New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
 
-        fsDecrypted.Write(New StreamReader(cryptostreamDecr).ReadToEnd)
+        Dim buffer(4095) As Byte
+        Dim leidos As Integer = cryptostreamDecr.Read(buffer, 0, buffer.Length)
+        Do While leidos > 0
+            fsDecrypted.Write(buffer, 0, leidos)
+            leidos = cryptostreamDecr.Read(buffer, 0, buffer.Length)
+        Loop
         fsDecrypted.Flush()
         fsDecrypted.Close()
+        cryptostreamDecr.Close()
+        fsread.Close()
 
     End Sub
     Public Sub Limpiar_Carpeta_Temporal()
@@ -307,9 +317,8 @@ Module Modulo_Guardar
         Try
 
             Dim ms As New MemoryStream
-            Dim fs As New FileStream(Ruta, FileMode.Create, FileAccess.ReadWrite)
-
             bm.Save(ms, Drawing.Imaging.ImageFormat.Bmp)
+            Dim fs As New FileStream(Ruta, FileMode.Create, FileAccess.ReadWrite)
             ms.WriteTo(fs)
             fs.Dispose()
             ms.Dispose()
