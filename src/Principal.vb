@@ -131,10 +131,10 @@ Public Class Principal
         Try
 
             ' Index 0 is the executable path, so 1 is the first argument. With no argument the
-            ' index is out of range and the empty Catch ignores it. EndsWith is case-sensitive
-            ' here, so a path ending in ".af" is not opened.
+            ' index is out of range and the empty Catch ignores it. EndsWith ignores case
+            ' here, so a path ending in ".af" is opened too.
             Archivo_Abrir = Environment.GetCommandLineArgs(1)
-            If Archivo_Abrir.EndsWith(".AF") Then
+            If Archivo_Abrir.EndsWith(".AF", StringComparison.OrdinalIgnoreCase) Then
 
                 Abrir_Proyecto(Archivo_Abrir)
             End If
