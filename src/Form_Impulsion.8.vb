@@ -50,7 +50,7 @@ Partial Public Class Form_Impulsion
 
     End Sub
 
-    Private Function IconoFicha(ByVal ruta As String) As System.Drawing.Bitmap
+    Public Function IconoFicha(ByVal ruta As String) As System.Drawing.Bitmap
         Using ico As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(ruta)
             Return ico.ToBitmap
         End Using
@@ -69,13 +69,15 @@ Partial Public Class Form_Impulsion
             If Not .Ruta_Revit Is Nothing Then '' Para cada una de las fichas tecnicas del Documento
                 For i_BIM = 0 To .Ruta_Revit.Count - 1                 'Buscamos todas las fichas pertenecientes a la plantilla de impulsion y a las compuertas, filtros y plenums posibles.
                     BIM_ListView.Items.Add(.Ruta_Revit(i_BIM), ExtraeNombreAF(.Ruta_Revit(i_BIM)), i_BIM)
-                    ImListBIM.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data & .Ruta_Revit(i_BIM).ToString).ToBitmap) 'y lo añadimos a la nueva imageList
+                    ImListBIM.Images.Add(IconoFicha(Ruta_Data & .Ruta_Revit(i_BIM).ToString)) 'y lo añadimos a la nueva imageList
                 Next                                      'Pasamos a la siguiente ficha y lo hacemos de nuevo.
                 Label_BIM.Visible = True
             End If
 
         End With
+        Dim ImListAnterior As ImageList = BIM_ListView.SmallImageList
         BIM_ListView.SmallImageList = ImListBIM
+        If Not ImListAnterior Is Nothing Then ImListAnterior.Dispose()
 
     End Sub
 
@@ -349,23 +351,22 @@ Partial Public Class Form_Impulsion
         sel_Plen = Not Parametros_Impulsion.Plenum_Seleccionado.Id_Plenum = 1
 
         ' Accessory rows match L or L=0 and H or H=0, and also return CANT_ACC. Item 0 of
-        ' Lista_Acc is always included by its Id_Tarifa, so Lista_Acc must hold at least one
-        ' entry.
-        consulta_SQL_Producto = consulta_SQL_componentes & ", CANT_ACC FROM Tarifa_OV WHERE (L=" & CStr(Parametros_Impulsion.Longitud_Nominal) & " OR L=0) AND (H=" & CStr(Parametros_Impulsion.Altura_Nominal) & " OR H=0) AND (COD_EFLOW_ACCMONTAJE=" & CStr(Plantilla_Impulsion.Lista_Acc(0).Id_Tarifa)
+        ' Lista_Acc is always included by its Id_Tarifa; with no accessory the query is not run.
+        consulta_SQL_Producto = consulta_SQL_componentes & ", CANT_ACC FROM Tarifa_OV WHERE (L=" & CStr(Parametros_Impulsion.Longitud_Nominal) & " OR L=0) AND (H=" & CStr(Parametros_Impulsion.Altura_Nominal) & " OR H=0) AND (COD_EFLOW_ACCMONTAJE="
 
         If Plantilla_Impulsion.Lista_Acc.Count >= 1 Then
+            consulta_SQL_Producto += CStr(Plantilla_Impulsion.Lista_Acc(0).Id_Tarifa)
             For i = 1 To Plantilla_Impulsion.Lista_Acc.Count - 1
                 ' From index 1 on, an accessory is added by Id_Tarifa only when its CompatiblePlenum
                 ' differs from sel_Plen. With a plenum chosen (sel_Plen True), only accessories
                 ' with CompatiblePlenum False are added.
                 If Not sel_Plen = Plantilla_Impulsion.Lista_Acc(i).CompatiblePlenum Then consulta_SQL_Producto += " OR COD_EFLOW_ACCMONTAJE=" & CStr(Plantilla_Impulsion.Lista_Acc(i).Id_Tarifa)
             Next
+            ' Closes the OR group opened after "AND (" in the accessory query.
+            consulta_SQL_Producto += ")"
+            DaD_Producto_OV = New OleDbDataAdapter(consulta_SQL_Producto, dBConnection)
+            DaD_Producto_OV.Fill(TaD_Producto_OV_accDifusor)
         End If
-
-        ' Closes the OR group opened after "AND (" in the accessory query.
-        consulta_SQL_Producto += ")"
-        DaD_Producto_OV = New OleDbDataAdapter(consulta_SQL_Producto, dBConnection)
-        DaD_Producto_OV.Fill(TaD_Producto_OV_accDifusor)
 
         Finally
             dBConnection.Close()
