@@ -277,7 +277,7 @@ Partial Public Class Form_Retorno
                             FichaTecnica_ListView.Items.Insert(doc, ExtraeNombreAF(.Ruta_Fichas_Producto(doc)), doc)
                             ' ExtractAssociatedIcon needs the file to exist under Ruta_Data, and
                             ' throws otherwise.
-                            imgList.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data + .Ruta_Fichas_Producto(doc).ToString).ToBitmap)
+                            imgList.Images.Add(MiImpulsion.IconoFicha(Ruta_Data + .Ruta_Fichas_Producto(doc).ToString))
                         Next
                     End If
 
@@ -285,7 +285,7 @@ Partial Public Class Form_Retorno
                     If Not .Ruta_Fichas_Producto_Daldera Is Nothing Then
                         For doc = 0 To .Ruta_Fichas_Producto_Daldera.Count - 1
                             FichaTecnica_ListView.Items.Insert(doc, .Ruta_Fichas_Producto_Daldera(doc), ExtraeNombreDaldera(.Ruta_Fichas_Producto_Daldera(doc)), doc)
-                            imgList.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data + .Ruta_Fichas_Producto_Daldera(doc).ToString).ToBitmap)
+                            imgList.Images.Add(MiImpulsion.IconoFicha(Ruta_Data + .Ruta_Fichas_Producto_Daldera(doc).ToString))
                         Next
                     End If
 
@@ -293,7 +293,7 @@ Partial Public Class Form_Retorno
                     If Not .Ruta_Fichas_Producto_FG Is Nothing Then
                         For doc = 0 To .Ruta_Fichas_Producto_FG.Count - 1
                             FichaTecnica_ListView.Items.Insert(doc, .Ruta_Fichas_Producto_FG(doc), ExtraeNombreAF(.Ruta_Fichas_Producto_FG(doc)), doc)
-                            imgList.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data + .Ruta_Fichas_Producto_FG(doc).ToString).ToBitmap)
+                            imgList.Images.Add(MiImpulsion.IconoFicha(Ruta_Data + .Ruta_Fichas_Producto_FG(doc).ToString))
                         Next
                     End If
 
@@ -303,7 +303,9 @@ Partial Public Class Form_Retorno
 
 
         ' The image list is attached only after it is filled. For an unknown brand it stays empty.
+        Dim imgListAnterior As ImageList = Me.FichaTecnica_ListView.SmallImageList
         Me.FichaTecnica_ListView.SmallImageList = imgList
+        If Not imgListAnterior Is Nothing Then imgListAnterior.Dispose()
 
     End Sub
 
@@ -318,14 +320,16 @@ Partial Public Class Form_Retorno
             If Not .Ruta_Revit Is Nothing Then
                 For doc = 0 To .Ruta_Revit.Count - 1
                     BIM_ListView.Items.Add(.Ruta_Revit(doc), ExtraeNombreAF(.Ruta_Revit(doc)), doc)
-                    imgList.Images.Add(System.Drawing.Icon.ExtractAssociatedIcon(Ruta_Data + .Ruta_Revit(doc).ToString).ToBitmap)
+                    imgList.Images.Add(MiImpulsion.IconoFicha(Ruta_Data + .Ruta_Revit(doc).ToString))
                 Next
                 ' The label is shown whenever the list exists, even if it is empty.
                 Me.Label_BIM.Visible = True
             End If
         End With
 
+        Dim imgListAnterior As ImageList = Me.BIM_ListView.SmallImageList
         Me.BIM_ListView.SmallImageList = imgList
+        If Not imgListAnterior Is Nothing Then imgListAnterior.Dispose()
 
     End Sub
 
