@@ -563,9 +563,10 @@ Partial Public Class Form_Retorno
 
     Private Sub Filtro_ComboBox_DropDownClosed(sender As Object, e As System.EventArgs) Handles Filtro_ComboBox.DropDownClosed
 
-        ' Index maps to Lista_Filtro because the open list was built in that order. Here the list
-        ' is not shrunk to the reference.
+        ' Index maps to Lista_Filtro because the open list was built in that order. The list is
+        ' then shrunk to the reference, as for the damper and the plenum.
         Parametros_Retorno.Filtro_Seleccionado = Plantilla_Retorno.Lista_Filtro(Filtro_ComboBox.SelectedIndex)
+        filtro_ComboBox_RegistrarValor()
 
         Calcular_dP()
         Calcular_Lw()
