@@ -787,7 +787,7 @@ Module Module_Calculo
 
                                         Case Is = "Conica"
                                             If Vena_Loc.Vz > 0 Then
-                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
+                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             Else
                                                 Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             End If
@@ -805,7 +805,7 @@ Module Module_Calculo
 
                                         Case Is = "Radial"
                                             If Vena_Loc.Vz > 0 Then
-                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * (1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
+                                                Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 + Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             Else
                                                 Vena_Loc.V(siguenteit_local) = Vena_Loc.V(siguenteit_local) * Math.Max(0.0, 1 - Signo_Delta * Correccion_Velocidad_Por_Temperatura * Vena_Loc.Recorrido ^ 2) ^ (1 / 3)
                                             End If
@@ -1661,10 +1661,10 @@ Module Module_Calculo
 
         'De NombreCorto damos la vuelta y ya está.
         Dim Ninv As String : Ninv = ""
-        ' Reading backwards stops at the first "\" or one short of the start. An empty text before
-        ' "_FT" makes the first index -1 and throws.
+        ' Reading backwards stops at the first "\" or at the start. An empty text before "_FT"
+        ' gives an empty result.
         indice = 0
-        Do Until NombreCorto(NombreCorto.Length - indice - 1) = "\" Or indice >= NombreCorto.Length - 1
+        Do Until indice >= NombreCorto.Length OrElse NombreCorto(NombreCorto.Length - indice - 1) = "\"
             Ninv += NombreCorto(NombreCorto.Length - indice - 1)
             indice += 1
         Loop
