@@ -219,7 +219,7 @@ Module Modulo_Guardar
     Public Sub Guardar_Proyecto_Texto()
         Dim Final As IO.Stream
         Dim PathFinal As String
-        PathFinal = Application.StartupPath & "blanco"
+        PathFinal = IO.Path.Combine(Application.StartupPath, "blanco")
         Final = IO.File.Create(PathFinal)
 
 
