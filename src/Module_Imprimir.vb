@@ -17,6 +17,7 @@ Module Module_Imprimir
         accessCommand = New OleDb.OleDbCommand(QueryOleDB, dBConnection)
         'abrimos la conexion
         dBConnection.Open()
+        Try
         accessCommand.ExecuteNonQuery()
 
         Dim SQL As String
@@ -34,7 +35,9 @@ Module Module_Imprimir
         Next
 
         'CERRAMOS LA CONEXION
+        Finally
         dBConnection.Close()
+        End Try
 
     End Sub
 
@@ -219,6 +222,7 @@ Module Module_Imprimir
         accessCommand = New OleDb.OleDbCommand(QueryOleDB, dBConnection)
         'abrimos la conexion
         dBConnection.Open()
+        Try
         accessCommand.ExecuteNonQuery()
 
         Dim SQL As String
@@ -234,7 +238,9 @@ Module Module_Imprimir
         Next
 
         'CERRAMOS LA CONEXION
+        Finally
         dBConnection.Close()
+        End Try
 
 
     End Sub
@@ -292,6 +298,7 @@ Module Module_Imprimir
         accessCommand = New OleDb.OleDbCommand(QueryOleDB, dBConnection)
         'abrimos la conexion
         dBConnection.Open()
+        Try
         accessCommand.ExecuteNonQuery()
 
         Dim SQL As String
@@ -307,7 +314,9 @@ Module Module_Imprimir
         Next
 
         'CERRAMOS LA CONEXION
+        Finally
         dBConnection.Close()
+        End Try
 
     End Sub
 
