@@ -8,7 +8,7 @@ Public Class DatosLocalTests
     ''' <summary>
     ''' Types into a room data box and leaves it for the name box, which raises its Validated.
     ''' </summary>
-    Private Shared Sub Escribir(ByVal Caja As TextBox, ByVal Texto As String)
+    Friend Shared Sub Escribir(ByVal Caja As TextBox, ByVal Texto As String)
         ProgramaFixture.Principal.Tab_Local.SelectedIndex = 0
         Caja.Focus()
         Caja.Text = Texto

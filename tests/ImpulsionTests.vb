@@ -63,4 +63,18 @@ Public Class ImpulsionTests
         ProyectoTests.Proyecto_Nuevo()
     End Sub
 
+    <Fact>
+    Public Sub Las_columnas_de_pared_se_conservan_en_un_local_mas_corto()
+        ProyectoTests.Proyecto_Nuevo()
+        DatosLocalTests.Escribir(MisDatosLocal.Profundidad_Local_TextBox, "16")
+        Seleccionar_Impulsion(1)
+        MiImpulsion.NColumnas_ComboBox.SelectedItem = 4
+        ' Walls 12 m long still take four grilles.
+        DatosLocalTests.Escribir(MisDatosLocal.Profundidad_Local_TextBox, "12")
+        ProgramaFixture.Principal.Tab_Local.SelectedIndex = 1
+        Assert.Equal(4, Parametros_Impulsion.N_ColumnaX)
+        Assert.Equal(4, MiImpulsion.NColumnas_ComboBox.SelectedItem)
+        ProyectoTests.Proyecto_Nuevo()
+    End Sub
+
 End Class

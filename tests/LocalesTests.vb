@@ -120,6 +120,12 @@ Public Class LocalesTests
 
         Selector.ConZonas_ToolStrip.PerformClick()
         Selector.AddZona_ToolStrip.PerformClick()
+        ' The zone that holds every room stays, beside the new empty one.
+        Dim Nueva As TreeNode = Selector.TreeView1.SelectedNode
+        Selector.TreeView1.SelectedNode = Selector.Nodo_Zona_Id(Proyecto.Lista_Zonas(0).Id_Zona)
+        ImprimirTests.Responder_Mensajes(Sub() Selector.Borrar_ToolStrip.PerformClick(), True)
+        Assert.Equal(2, Proyecto.Lista_Zonas.Count)
+        Selector.TreeView1.SelectedNode = Nueva
         ImprimirTests.Responder_Mensajes(Sub() Selector.Borrar_ToolStrip.PerformClick(), True)
         Dim Zona = Proyecto.Lista_Zonas.Single()
         Assert.Equal(Zona.Id_Zona, Proyecto.Seleccion.Id_Zona)

@@ -75,6 +75,20 @@ Public Class VistasTests
     End Sub
 
     <Fact>
+    Public Sub La_curva_de_induccion_se_puede_elegir()
+        ImpulsionTests.Seleccionar_Impulsion(2)
+        MiLocal.Induccion_RadioButton.PerformClick()
+        Try
+            Assert.Equal(2, Local_En_Curso.IsoSeleccionado)
+            ' Induction ratios run from 1 to 10.
+            MiLocal.Iso1.Value = 4
+            Assert.Equal(4.0!, Local_En_Curso.IsoInduccion)
+        Finally
+            MiLocal.Velocidad_RadioButton.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Las_vistas_ampliadas_se_dibujan_y_se_cierran_al_perder_el_foco()
         ImpulsionTests.Seleccionar_Impulsion(2)
         Dim Errores As New List(Of Exception)
