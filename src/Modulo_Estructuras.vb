@@ -632,7 +632,7 @@ Module Modulo_Estructuras
                     Dim VLong As Integer = V.Length
 
                     Dim Caracter As String = ""
-                    Dim umeric As String = ""
+                    Dim Numerico As String = ""
                     Dim Contar_Barras As Integer = 0
 
 
@@ -651,15 +651,15 @@ Module Modulo_Estructuras
                     For ID_Caracter = 0 To VLong - 1
                         Caracter = V(ID_Caracter)
                         If Not Caracter = "/" Then
-                            umeric += Caracter
+                            Numerico += Caracter
                         Else
-                            Ak_Lista(Contar_Barras) = umeric
-                            umeric = ""
+                            Ak_Lista(Contar_Barras) = Numerico
+                            Numerico = ""
                             Contar_Barras = Contar_Barras + 1
                         End If
                     Next
 
-                    Ak_Lista(Contar_Barras) = umeric
+                    Ak_Lista(Contar_Barras) = Numerico
 
 
                 End If
@@ -978,7 +978,7 @@ Module Modulo_Estructuras
             Dim Longitud As Integer = Valores.Length
 
             Dim Caracter As String = ""
-            Dim umeric As String = ""
+            Dim Numerico As String = ""
             Dim Contar_Barras As Integer = 0
 
 
@@ -997,16 +997,16 @@ Module Modulo_Estructuras
             For ID_Caracter = 0 To Longitud - 1
                 Caracter = Valores(ID_Caracter)
                 If Not Caracter = "/" Then
-                    umeric += Caracter
+                    Numerico += Caracter
                 Else
                     If Caracter = "." Or Caracter = "," Or Caracter = Separador_Decimal Then Caracter = Separador_Decimal
-                    KdP_Filtro(Contar_Barras) = umeric
-                    umeric = ""
+                    KdP_Filtro(Contar_Barras) = Numerico
+                    Numerico = ""
                     Contar_Barras = Contar_Barras + 1
                 End If
             Next
 
-            KdP_Filtro(Contar_Barras) = umeric
+            KdP_Filtro(Contar_Barras) = Numerico
 
             LwA_Filtro = Fila_Filtro(9)
             Descripcion_Filtro = Descripcion
@@ -1566,7 +1566,7 @@ Module Modulo_Estructuras
                     Dim VLong As Integer = V.Length
 
                     Dim Caracter As String = ""
-                    Dim umeric As String = ""
+                    Dim Numerico As String = ""
                     Dim Contar_Barras As Integer = 0
 
                     For ID_Caracter = 0 To VLong - 1
@@ -1582,15 +1582,15 @@ Module Modulo_Estructuras
                     For ID_Caracter = 0 To VLong - 1
                         Caracter = V(ID_Caracter)
                         If Not Caracter = "/" Then
-                            umeric += Caracter
+                            Numerico += Caracter
                         Else
-                            Ak_Lista_Retorno(Contar_Barras) = umeric
-                            umeric = ""
+                            Ak_Lista_Retorno(Contar_Barras) = Numerico
+                            Numerico = ""
                             Contar_Barras = Contar_Barras + 1
                         End If
                     Next
 
-                    Ak_Lista_Retorno(Contar_Barras) = umeric
+                    Ak_Lista_Retorno(Contar_Barras) = Numerico
 
                 End If
                 K_dP_Retorno = fila_K(45).ToString
