@@ -141,7 +141,7 @@ Partial Module Module3
 
     Private Sub Dibujar_Velocidad_Max_Planta()
 
-        ' Escala_circulo starts at 1 and is also set here, and the section markers use whatever value it holds.
+        ' Escala_circulo also starts at 1, so the section markers show before any plan report.
         Escala_circulo = 1
 
 
