@@ -111,9 +111,6 @@ Partial Public Class Form_Impulsion
 
             Afilas_NumericUpDown.Value = .A_LineaY
             If .N_LineaY > 1 Then Bfilas_NumericUpDown.Value = .B_LineaY
-            ' The wall layout stores A as 0, below the control's Minimum (the wall gap). Writing
-            ' that straight into Value would throw, so A is raised to Minimum first.
-            If .A_ColumnaX < Acolumnas_NumericUpDown.Minimum Then .A_ColumnaX = Acolumnas_NumericUpDown.Minimum
             Acolumnas_NumericUpDown.Value = .A_ColumnaX
             If .N_ColumnaX > 1 Then Bcolumnas_NumericUpDown.Value = .B_ColumnaX
 
