@@ -234,11 +234,11 @@ Partial Public Class Form_Retorno
 
             Indice_Longitud = Longitud_Nominal_ComboBox.SelectedIndex
             Indice_Altura = Altura_Nominal_ComboBox.SelectedIndex
-            Ak_Cantidad_Alturas = Altura_Nominal_ComboBox.Items.Count
+            Ak_Cantidad_Alturas = Contar_Alturas_Plantilla()
 
             ' Ak_Lista_Retorno is read as a table ordered by length, then by height. With 4
-            ' heights offered, length index 2 and height index 1 give entry 2·4 + 1 = 9. The list
-            ' must hold one entry for every length and height pair.
+            ' heights in the template, length index 2 and height index 1 give entry 2·4 + 1 = 9.
+            ' The list must hold one entry for every length and height pair.
             Resultados_Retorno.Ak_Retorno = Plantilla.Ak_Lista_Retorno(Indice_Longitud * Ak_Cantidad_Alturas + Indice_Altura)
 
         ElseIf valor_Ak = "Lista longitud" Then
@@ -263,6 +263,14 @@ Partial Public Class Form_Retorno
         End If
     End Sub
 
+    Private Function Contar_Alturas_Plantilla() As Integer
+        With Plantilla_Retorno
+            If .Altura_Lista_Retorno = "" And .Altura_Paso_Retorno <> 0 Then Return CInt((.Altura_Max_Retorno - .Altura_Min_Retorno) / .Altura_Paso_Retorno) + 1
+            If .Altura_Lista_Retorno <> "" Then Return .Altura_Lista_Retorno.Split("/"c).Length
+        End With
+        Return Altura_Nominal_ComboBox.Items.Count
+    End Function
+
     Private Sub Calcular_Vk()
         With Resultados_Retorno
             ' Dividing by 3600 turns an hourly flow into velocity per second. For example, 720 /
@@ -281,7 +289,7 @@ Partial Public Class Form_Retorno
 
         ' Same length-by-height index as the Ak list, used when the filter gives one coefficient
         ' per size. When KdP_Filtro has a single entry, that entry applies to every size.
-        Dim Valor_Indice As Integer = Altura_Nominal_ComboBox.SelectedIndex + (Longitud_Nominal_ComboBox.SelectedIndex * Altura_Nominal_ComboBox.Items.Count)
+        Dim Valor_Indice As Integer = Altura_Nominal_ComboBox.SelectedIndex + (Longitud_Nominal_ComboBox.SelectedIndex * Contar_Alturas_Plantilla())
         Kdp_generico = Parametros_Retorno.Filtro_Seleccionado.KdP_Filtro(0) * (Resultados_Retorno.Vk_Retorno ^ 2)
         If Parametros_Retorno.Filtro_Seleccionado.KdP_Filtro.GetLength(0) > 1 Then Kdp_generico = Parametros_Retorno.Filtro_Seleccionado.KdP_Filtro(Valor_Indice) * (Resultados_Retorno.Vk_Retorno ^ 2)
 
