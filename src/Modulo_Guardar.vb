@@ -280,12 +280,7 @@ Module Modulo_Guardar
         'Write the contents of the decrypted file.
         Dim fsDecrypted As New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
 
-        Dim buffer(4095) As Byte
-        Dim leidos As Integer = cryptostreamDecr.Read(buffer, 0, buffer.Length)
-        Do While leidos > 0
-            fsDecrypted.Write(buffer, 0, leidos)
-            leidos = cryptostreamDecr.Read(buffer, 0, buffer.Length)
-        Loop
+        cryptostreamDecr.CopyTo(fsDecrypted)
         fsDecrypted.Flush()
         fsDecrypted.Close()
         cryptostreamDecr.Close()
