@@ -568,8 +568,10 @@ Partial Public Class Form_Impulsion
             .A_ColumnaX = Limitar(.A_ColumnaX, Acolumnas_NumericUpDown.Maximum, Acolumnas_NumericUpDown.Minimum)
             Acolumnas_NumericUpDown.Value = .A_ColumnaX
 
-            If Not .N_ColumnaX = 1 Then .B_ColumnaX = Limitar(.B_ColumnaX, Bcolumnas_NumericUpDown.Maximum, Bcolumnas_NumericUpDown.Minimum)
-            If Not .N_ColumnaX = 1 Then Bcolumnas_NumericUpDown.Value = .B_ColumnaX
+            If Not .N_ColumnaX = 1 Then
+                .B_ColumnaX = Limitar(.B_ColumnaX, Bcolumnas_NumericUpDown.Maximum, Bcolumnas_NumericUpDown.Minimum)
+                Bcolumnas_NumericUpDown.Value = .B_ColumnaX
+            End If
 
             Desactivar_AB_Columnas = False
 
