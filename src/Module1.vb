@@ -114,7 +114,7 @@ Partial Module Module1
 
 
 
-    Private Sub Liberar(ByVal Objeto As IDisposable)
+    Friend Sub Liberar(ByVal Objeto As IDisposable)
         If Objeto IsNot Nothing Then Objeto.Dispose()
     End Sub
 

@@ -139,16 +139,16 @@ Module Module2
         ' as the depth grows, they keep a similar width on screen. Example: a depth of 5000 gives
         ' walls 20 units wide.
         Ancho_Paredes = Local.Profundidad_Local / 250
-        If LapizBorde IsNot Nothing Then LapizBorde.Dispose()
-        If LapizVentana IsNot Nothing Then LapizVentana.Dispose()
-        If Lapiz_Zona_Ocupada IsNot Nothing Then Lapiz_Zona_Ocupada.Dispose()
-        If Lapiz_Ejes IsNot Nothing Then Lapiz_Ejes.Dispose()
-        If Lapiz_Difusor IsNot Nothing Then Lapiz_Difusor.Dispose()
-        If Lapiz_Vena IsNot Nothing Then Lapiz_Vena.Dispose()
-        If Lapiz_A IsNot Nothing Then Lapiz_A.Dispose()
-        If TipoLetra IsNot Nothing Then TipoLetra.Dispose()
-        If Lapiz_Coordenadas IsNot Nothing Then Lapiz_Coordenadas.Dispose()
-        If Brocha_Fondo IsNot Nothing Then Brocha_Fondo.Dispose()
+        Liberar(LapizBorde)
+        Liberar(LapizVentana)
+        Liberar(Lapiz_Zona_Ocupada)
+        Liberar(Lapiz_Ejes)
+        Liberar(Lapiz_Difusor)
+        Liberar(Lapiz_Vena)
+        Liberar(Lapiz_A)
+        Liberar(TipoLetra)
+        Liberar(Lapiz_Coordenadas)
+        Liberar(Brocha_Fondo)
         LapizBorde = New Pen(Color.DimGray, Ancho_Paredes)
         LapizVentana = New Pen(Color.DarkBlue, Ancho_Paredes)
         Lapiz_Zona_Ocupada = New Pen(Color.DarkGray, Local.Profundidad_Local / 500)
@@ -182,8 +182,8 @@ Module Module2
     Private Sub Preparacion_Dibujo(ByVal Local As Estructura_Local)
         Dim Anchura, Altura As Single
 
-        If dibujo_Y IsNot Nothing Then dibujo_Y.Dispose()
-        If dibujo_Z IsNot Nothing Then dibujo_Z.Dispose()
+        Liberar(dibujo_Y)
+        Liberar(dibujo_Z)
         dibujo_Y = Graphics.FromImage(Bitmap_Y)
         dibujo_Z = Graphics.FromImage(Bitmap_Z)
         ' PREPARACION DIBUJO EN PLANTA

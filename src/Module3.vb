@@ -418,7 +418,7 @@ Partial Module Module3
     End Sub
     Private Sub Preparacion_Dibujo_Report_Planta()
         'Transformar el plano para tener el area de dibujo hacia arriba
-        If dibujo_Y IsNot Nothing Then dibujo_Y.Dispose()
+        Liberar(dibujo_Y)
         dibujo_Y = Graphics.FromImage(PbY)
 
         Dim Imagen_Ancho As Single = PbY.Width / Escala
@@ -526,7 +526,7 @@ Partial Module Module3
     Private Sub Inicializar_Escala_Report_Seccion()
         ' The section's Graphics is created here, unlike the plan's, so
         ' Preparacion_Dibujo_Report_Seccion must run after this method.
-        If dibujo_Z IsNot Nothing Then dibujo_Z.Dispose()
+        Liberar(dibujo_Z)
         dibujo_Z = Graphics.FromImage(PbZ)
         'Longitud
         Longitud = Local_En_Curso.Profundidad_Local
