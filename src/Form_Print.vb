@@ -323,7 +323,7 @@ Public Class Form_Print
                 Local = Proyecto.Lista_Zonas(Numero_Zona).Listado_Locales(Numero_Local)
 
 
-                DbCommand = New OleDb.OleDbCommand(Imprimir_Local(Zona_Actual, Local, Impulsion_Activo), dBConnection)
+                DbCommand = Imprimir_Local(Zona_Actual, Local, Impulsion_Activo)
 
                 DbCommand.ExecuteNonQuery()
 

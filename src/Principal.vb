@@ -252,7 +252,7 @@ Public Class Principal
         cmdDelete.ExecuteNonQuery()
 
         'Actualizar Informacion
-        Dim cmdImprimir As New OleDbCommand(Imprimir_Local(Proyecto.Lista_Zonas.First(Function(Z) Z.Id_Zona = Proyecto.Seleccion.Id_Zona), Local_En_Curso, Impulsion), dBConnection)
+        Dim cmdImprimir As OleDbCommand = Imprimir_Local(Proyecto.Lista_Zonas.First(Function(Z) Z.Id_Zona = Proyecto.Seleccion.Id_Zona), Local_En_Curso, Impulsion)
         cmdImprimir.ExecuteNonQuery()
 
         dBConnection.Close()

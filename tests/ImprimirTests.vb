@@ -66,6 +66,10 @@ Public Class ImprimirTests
         Dim Nombre As String = Local_En_Curso.Nombre_Local
         ' An apostrophe in the name must not break the report's SQL text.
         Nombrar_Local("Salle d'eau")
+        ' Nor one in a catalogue text, such as a French model name in the specification.
+        Dim Modelo As String = Plantilla_Impulsion.Modelo(ValorIdioma)
+        Plantilla_Impulsion.Modelo(ValorIdioma) = "Grille d'air"
+        MiImpulsion.ActualizarReferencia_Impulsion()
         Try
             ProgramaFixture.Principal.ProyectoCompletoToolStripMenuItem.PerformClick()
             Application.DoEvents()
@@ -81,6 +85,8 @@ Public Class ImprimirTests
             Assert.True(ProgramaFixture.Principal.Enabled)
         Finally
             Nombrar_Local(Nombre)
+            Plantilla_Impulsion.Modelo(ValorIdioma) = Modelo
+            MiImpulsion.ActualizarReferencia_Impulsion()
         End Try
     End Sub
 
