@@ -305,7 +305,7 @@ Module Module_Imprimir
         Dim command As OleDb.OleDbCommand
 
         For Each row As DataRow In Tabla_Resultados.Rows
-            SQL = "INSERT INTO Tabla_Resultados_Acusticos (Valor,100,50,25,Unidad) VALUES (?,?,?,?,?)"
+            SQL = "INSERT INTO Tabla_Resultados_Acusticos (Valor,[100],[50],[25],Unidad) VALUES (?,?,?,?,?)"
             command = New OleDb.OleDbCommand(SQL, dBConnection)
             For col = 0 To 4
                 command.Parameters.AddWithValue("?", row(col).ToString)
