@@ -108,7 +108,7 @@ Module Modulo_Guardar
     End Sub
     Public Sub CargarProyecto(ByVal ruta As String)
 
-        Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New Tipos_Proyecto}
         Dim Mi_Zona As Estructura_Zona
         Dim Mi_Local As Estructura_Local
 
@@ -322,5 +322,26 @@ Module Modulo_Guardar
 
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Lets a project file name only the types that a saved project holds: the program's own
+    ''' structures, their points and bitmaps, plain values, and arrays and lists of these. Any other type
+    ''' stops the open.
+    ''' </summary>
+    Private Class Tipos_Proyecto
+        Inherits Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim Tipo As Type = Type.GetType(typeName & ", " & assemblyName)
+            If Tipo Is Nothing OrElse Not Permitido(Tipo) Then Throw New Runtime.Serialization.SerializationException(typeName)
+            Return Tipo
+        End Function
+
+        Private Shared Function Permitido(ByVal Tipo As Type) As Boolean
+            If Tipo.IsArray Then Return Permitido(Tipo.GetElementType())
+            If Tipo.IsGenericType Then Return Tipo.GetGenericTypeDefinition() Is GetType(List(Of )) AndAlso Permitido(Tipo.GetGenericArguments()(0))
+            Return Tipo.Assembly Is GetType(Estructura_Proyecto).Assembly OrElse Tipo.IsPrimitive OrElse Tipo Is GetType(String) OrElse Tipo Is GetType(Decimal) OrElse Tipo Is GetType(Point) OrElse Tipo Is GetType(Bitmap)
+        End Function
+    End Class
 
 End Module
