@@ -57,11 +57,12 @@ Public Class Form_SeleccionarProductoOV
                 For Each row In Tablas(0).Rows
                     For Each Articulo In Parametros_Impulsion.ListaArticulos
                         ' Only two brand settings match anything: "Daldera" compares column 0
-                        ' with COD, "CaltaLio" compares column 2 with DESC2. The stored article
-                        ' objects themselves are reused, so their quantities and prices are kept.
+                        ' with COD, "CaltaLio" compares column 2 with DESC2. Copies of the stored
+                        ' articles keep their quantities and prices, and the spinner changes only
+                        ' the copies, so Cancel leaves the stored choice as it was.
                         If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                             ListaIndices.Add(Tablas(0).Rows.IndexOf(row))
-                            Lista_Articulos_Daldera.Add(Articulo)
+                            Lista_Articulos_Daldera.Add(Articulo.Copia())
                         End If
                     Next
                 Next
@@ -92,7 +93,7 @@ Public Class Form_SeleccionarProductoOV
                     For Each Articulo In Parametros_Retorno.ListaArticulos
                         If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                             ListaIndices.Add(Tablas(0).Rows.IndexOf(row))
-                            Lista_Articulos_Daldera.Add(Articulo)
+                            Lista_Articulos_Daldera.Add(Articulo.Copia())
                         End If
                     Next
                 Next
@@ -128,7 +129,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Impulsion.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(1).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next
@@ -154,7 +155,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Retorno.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(1).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next
@@ -187,7 +188,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Impulsion.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(2).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next
@@ -211,7 +212,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Retorno.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(2).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next
@@ -244,7 +245,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Impulsion.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(3).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next
@@ -268,7 +269,7 @@ Public Class Form_SeleccionarProductoOV
                         For Each Articulo In Parametros_Retorno.ListaArticulos
                             If (My.Settings.Marca = "Daldera" And row(0) = Articulo.COD) Or (My.Settings.Marca = "CaltaLio" And row(2) = Articulo.DESC2) Then
                                 ListaIndices.Add(Tablas(3).Rows.IndexOf(row))
-                                Lista_Articulos_Daldera.Add(Articulo)
+                                Lista_Articulos_Daldera.Add(Articulo.Copia())
                             End If
                         Next
                     Next

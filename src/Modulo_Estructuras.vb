@@ -1072,6 +1072,10 @@ Module Modulo_Estructuras
             PU = PU0
             Cantidad_Por_Dif = Cantidad_Por_Dif0
         End Sub
+
+        Public Function Copia() As Estructura_Articulo_Daldera
+            Return CType(MemberwiseClone(), Estructura_Articulo_Daldera)
+        End Function
     End Class
 
     <Serializable()>

@@ -11,6 +11,15 @@ Public Class ExportarTests
         Dim Articulos As New Form_SeleccionarProductoOV(New List(Of DataTable) From {Difusores}, True)
         Articulos.Show()
         Articulos.Aceptar_Button.PerformClick()
+        ' Reopened under a brand that restores the stored choice, a quantity changed and then
+        ' cancelled is dropped.
+        Dim Marca As String = Global.e_Flow.My.Settings.Marca
+        Global.e_Flow.My.Settings.Marca = "Daldera"
+        Dim Otra_Vez As New Form_SeleccionarProductoOV(New List(Of DataTable) From {Difusores}, True)
+        Otra_Vez.Show()
+        Otra_Vez.Cantidad_NumericUpDown.Value += 1
+        Otra_Vez.Cancelar_Button.PerformClick()
+        Global.e_Flow.My.Settings.Marca = Marca
         Try
             Dim Antes As DateTime = DateTime.Now.AddSeconds(-1)
             ProgramaFixture.Principal.Export_FG.PerformClick()
