@@ -63,7 +63,8 @@ Module Modulo_Estructuras
     ''' <summary>
     ''' Fills the four lists passed in, which the caller creates, with the active compuertas,
     ''' plenums, filters and accessories named by "/"-separated id texts. Each group runs its own
-    ''' query and keeps the order of its id text.
+    ''' query and keeps the order of its id text. An empty id text (a null column) leaves its list
+    ''' empty.
     ''' </summary>
     Public Sub Colectar_Accesorios_Y_Opciones(ByVal Texto_Id_Compuertas As String, ByVal Texto_Id_Plenum As String, ByVal Texto_Id_Filtro As String, ByVal Texto_Id_ACC As String, _
                                               ByVal Lista_Compuerta As List(Of Estructura_Compuerta), ByVal Lista_Plenum As List(Of Estructura_Plenum), _
@@ -79,7 +80,7 @@ Module Modulo_Estructuras
         Dim Longitud_Filtro As Integer
 
         'Compuertas
-        If Ids_Compuerta.Count > 0 Then
+        If Texto_Id_Compuertas <> "" Then
             ' One placeholder is built per id, so "3/7/12" gives "(Id_Compuerta=? OR
             ' Id_Compuerta=? OR Id_Compuerta=?)". The activation column is chosen by
             ' My.Settings.Marca, so rows switched off for that setting are never returned.
@@ -122,7 +123,7 @@ Module Modulo_Estructuras
         'Plenum
         Ids_Plenum = New List(Of String)
         Ids_Plenum = Extraer_Lista(Texto_Id_Plenum, "/")
-        If Ids_Plenum.Count > 0 Then
+        If Texto_Id_Plenum <> "" Then
             Dim Consulta_Plenum As String = "SELECT * FROM " & Texto_Tabla_Plenum & " WHERE " & IIf(My.Settings.Marca = "Daldera", "ActivadoDaldera=True", "Activado=True") & " AND " & "(Id_Plenum=?"
             For v = 1 To Ids_Plenum.Count - 1
                 Consulta_Plenum = Consulta_Plenum & " OR Id_Plenum=?"
@@ -159,7 +160,8 @@ Module Modulo_Estructuras
         Valor = ""
         Ids_Filtro = New List(Of Integer)
         ' This is the same split as Extraer_Lista, done by hand into integers. The value after the
-        ' last "/" is added after the loop, so it too must be integer text.
+        ' last "/" is added after the loop, so it too must be integer text. An empty text (a null
+        ' column) gives no id, as in the other groups.
         For z = 0 To Longitud_Filtro - 1
             Caracter = Texto_Id_Filtro(z)
             If Not Caracter = "/" Then
@@ -169,7 +171,7 @@ Module Modulo_Estructuras
                 Valor = ""
             End If
         Next
-        Ids_Filtro.Add(CInt(Valor))
+        If Texto_Id_Filtro <> "" Then Ids_Filtro.Add(CInt(Valor))
         If Ids_Filtro.Count > 0 Then
             ' Filter ids are parsed with CInt and written into the SQL text as integers, so "1/4"
             ' gives "(Id_Filtro=1 OR Id_Filtro=4)". Every item must be integer text or CInt throws
@@ -203,7 +205,7 @@ Module Modulo_Estructuras
         'Accesorios
         Ids_Acc = New List(Of String)
         Ids_Acc = Extraer_Lista(Texto_Id_ACC, "/")
-        If Ids_Acc.Count > 0 Then
+        If Texto_Id_ACC <> "" Then
             Dim Consulta_Acc As String = "SELECT * FROM " & Texto_Tabla_Acc & " WHERE " & IIf(My.Settings.Marca = "Daldera", "ActivadoDaldera=True", "Activado=True") & " AND " & "(Id_ACC=?"
             If Ids_Acc.Count > 1 Then
                 For ao = 1 To Ids_Acc.Count - 1

@@ -23,6 +23,23 @@ Public Class ImpulsionTests
         Assert.True(Resultados_Impulsion.Lw_dBA_Total(0) > 0)
         Assert.True(Resultados_Impulsion.Lp_dBA_Total(0) > 0)
         Assert.NotNull(MiImpulsion.Imagen_PictureBox.Image)
+
+        ' A catalogue row with no accessories (an empty id text) is chosen the same way.
+        ' The program's own OleDb command type, over the same connection.
+        Dim Comando As Type = dBConnection.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand")
+        Dim Ejecutar = Sub(SQL As String)
+                           dBConnection.Open()
+                           Activator.CreateInstance(Comando, SQL, dBConnection).ExecuteNonQuery()
+                           dBConnection.Close()
+                       End Sub
+        Ejecutar("UPDATE Impulsion SET Ids_Acc='' WHERE Id=2")
+        Try
+            Seleccionar_Impulsion(2)
+            Assert.Empty(Plantilla_Impulsion.Lista_Acc)
+            Assert.True(Resultados_Impulsion.Vk > 0)
+        Finally
+            Ejecutar("UPDATE Impulsion SET Ids_Acc='1/3' WHERE Id=2")
+        End Try
     End Sub
 
     <Fact>
