@@ -544,6 +544,7 @@ Module Modulo_Estructuras
             currentCulture.NumberFormat.NumberDecimalSeparator = ","
             currentCulture.NumberFormat.NumberGroupSeparator = "."
             System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
+            Try
 
 
             Id_difusor = Id_difusor0
@@ -862,12 +863,15 @@ Module Modulo_Estructuras
 
             Colectar_Accesorios_Y_Opciones(ConsultaOpcionesCompuerta, ConsultaOpcionesPlenum, ConsultaOpcionesFiltro, ConsultaOpcionesAcc, Lista_Compuerta, Lista_Plenum, Lista_Filtro, Lista_Acc)
 
+            Finally
             ' Only the two separators were changed, so putting their saved values back on the
-            ' clone returns number parsing and formatting to the state found on entry. Code added
-            ' after these lines runs with the user's separators again.
+            ' clone returns number parsing and formatting to the state found on entry, also when
+            ' the template could not be read. Code added after these lines runs with the user's
+            ' separators again.
             currentCulture.NumberFormat.NumberDecimalSeparator = separadorDecimal
             currentCulture.NumberFormat.NumberGroupSeparator = separadorMiles
             System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
+            End Try
 
 
         End Sub
@@ -1507,6 +1511,7 @@ Module Modulo_Estructuras
             currentCulture.NumberFormat.NumberDecimalSeparator = ","
             currentCulture.NumberFormat.NumberGroupSeparator = "."
             System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
+            Try
 
             Id_Difusor_Retorno = Id_difusor0
             Dim T_K_Impulsion_Variables As New DataTable
@@ -1686,9 +1691,11 @@ Module Modulo_Estructuras
 
             Colectar_Accesorios_Y_Opciones(ConsultaOpcionesCompuerta, ConsultaOpcionesPlenum, ConsultaOpcionesFiltro, ConsultaOpcionesAcc, Lista_Compuerta, Lista_Plenum, Lista_Filtro, Lista_Acc)
 
+            Finally
             currentCulture.NumberFormat.NumberDecimalSeparator = separadorDecimal
             currentCulture.NumberFormat.NumberGroupSeparator = separadorMiles
             System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
+            End Try
 
 
         End Sub
