@@ -325,8 +325,8 @@ Module Modulo_Guardar
 
     ''' <summary>
     ''' Lets a project file name only the types that a saved project holds: the program's own
-    ''' structures, their points and bitmaps, plain values, and arrays and lists of these. Any other type
-    ''' stops the open.
+    ''' structures, their points and bitmaps, plain values, and arrays and lists of these. Any
+    ''' other type stops the open.
     ''' </summary>
     Private Class Tipos_Proyecto
         Inherits Runtime.Serialization.SerializationBinder
